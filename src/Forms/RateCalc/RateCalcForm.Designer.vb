@@ -18,6 +18,53 @@ Partial Class RateCalcForm
     'Windows フォーム デザイナーで必要です。
     Private components As System.ComponentModel.IContainer
 
+    Private Sub InitializeComponent()
+        Label4 = NewLabel(8, 12, "機種名")
+        NameBox = New TextBox With {.Location = New Point(110, 8), .Width = 200}
+        Label1 = NewLabel(8, 40, "確変タイプ")
+        KakuhenCombo = New ComboBox With {.Location = New Point(110, 36), .Width = 70, .DropDownStyle = ComboBoxStyle.DropDownList}
+        KakuhenCombo.Items.AddRange({"ST", "次回", "転落"})
+        Label2 = NewLabel(190, 40, "ST回数")
+        StkaisuBox = NewNumber(290, 36, 100, 99999)
+        Label3 = NewLabel(8, 68, "通常・高確 1/")
+        TujyouBox = New TextBox With {.Location = New Point(110, 64), .Width = 70, .Text = "319.7"}
+        KoukakuBox = New TextBox With {.Location = New Point(190, 64), .Width = 70, .Text = "39.9"}
+        StateNameColumn = NewColumn("状態")
+        KakuritsuColumn = NewColumn("確率")
+        DenSapoColumn = NewColumn("電サポ")
+        KomentColumn = NewColumn("コメント")
+        StateGrid = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
+        StateGrid.Columns.AddRange(StateNameColumn, KakuritsuColumn, DenSapoColumn, KomentColumn)
+        StateGroup = New GroupBox With {.Location = New Point(370, 4), .Size = New Size(460, 120), .Text = "状態"}
+        StateGroup.Controls.Add(StateGrid)
+        NowStateColumn = NewColumn("現状態")
+        TousenColumn = NewColumn("当選")
+        FuriwakeColumn = NewColumn("振分")
+        RateColumn = NewColumn("確率", True)
+        NextStateColumn = NewColumn("次状態")
+        JitanColumn = NewColumn("時短")
+        AtakaColumn = NewColumn("R")
+        FirstColumn = NewColumn("1連", True)
+        SecondColumn = NewColumn("2連", True)
+        ThirdColumn = NewColumn("3連", True)
+        HesoGrid = New DataGridView With {.Dock = DockStyle.Fill, .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill}
+        HesoGrid.Columns.AddRange(NowStateColumn, TousenColumn, FuriwakeColumn, RateColumn, NextStateColumn, JitanColumn, AtakaColumn, FirstColumn, SecondColumn, ThirdColumn)
+        HesoGroup = New GroupBox With {.Location = New Point(8, 130), .Size = New Size(822, 200), .Text = "ヘソ振り分け"}
+        HesoGroup.Controls.Add(HesoGrid)
+        RateDenColumn = NewColumn("振分")
+        KindColumn = NewColumn("次状態")
+        JitanDenColumn = NewColumn("時短")
+        Ataka2Column = NewColumn("R")
+        DenGrid = New DataGridView With {.Dock = DockStyle.Fill}
+        DenGrid.Columns.AddRange(RateDenColumn, KindColumn, JitanDenColumn, Ataka2Column)
+        DenGroup = New GroupBox With {.Location = New Point(8, 336), .Size = New Size(500, 160), .Text = "電チュー振り分け"}
+        DenGroup.Controls.Add(DenGrid)
+        OkButton = New Button With {.Location = New Point(740, 470), .Text = "OK"}
+        ClientSize = New Size(840, 504)
+        Text = "スペック"
+        Controls.AddRange({Label4, NameBox, Label1, KakuhenCombo, Label2, StkaisuBox, Label3, TujyouBox, KoukakuBox, StateGroup, HesoGroup, DenGroup, OkButton})
+    End Sub
+
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label

@@ -18,6 +18,122 @@ Partial Class SimulationForm
     'Windows フォーム デザイナーで必要です。
     Private components As System.ComponentModel.IContainer
 
+    Private Sub InitializeComponent()
+        TitleLabel = NewLabel(8, 8, "機種未設定")
+        ValueLabel2 = NewLabel(8, 22, "通常 1/")
+        NormalBox = NewNumber(100, 20, 319.7D, 9999, 1)
+        ValueLabel12 = NewLabel(8, 50, "確変 1/")
+        DenSelectBox = NewNumber(100, 48, 39.9D, 9999, 1)
+        ValueLabel13 = NewLabel(190, 50, "(高確)")
+        ValueLabel14 = NewLabel(8, 78, "時短 1/")
+        DenSelectNormalBox = NewNumber(100, 76, 319.7D, 9999, 1)
+        ValueLabel15 = NewLabel(190, 78, "(電サポ)")
+        ValueLabel5 = NewLabel(8, 106, "回転率")
+        SpinRateBox = NewNumber(100, 104, 18, 100, 1)
+        ValueLabel7 = NewLabel(190, 106, "回/千円")
+        ValueLabel10 = NewLabel(8, 134, "賞球")
+        AttackBox1 = NewNumber(100, 132, 15)
+        ValueLabel11 = NewLabel(8, 162, "カウント")
+        AttackBox2 = NewNumber(100, 160, 10)
+        ValueLabel9 = NewLabel(8, 190, "出玉率 %")
+        DedamaRateBox = NewNumber(100, 188, 100, 999)
+        ValueLabel6 = NewLabel(290, 22, "電サポ ベース %")
+        DenRateBox = NewNumber(390, 20, 100, 999)
+        ValueLabel17 = NewLabel(290, 50, "発射数/回転")
+        DenKBox = NewNumber(390, 48, 5)
+        ValueLabel8 = NewLabel(290, 78, "換金率 円/玉")
+        ExchangeRateBox = NewNumber(390, 76, 4, 100, 2)
+        ValueLabel18 = NewLabel(290, 106, "台数")
+        QuantityBox = NewNumber(390, 104, 1, 999)
+        ValueLabel3 = NewLabel(290, 134, "稼働日数")
+        OperatingDayBox = NewNumber(390, 132, 30, 999)
+        ValueLabel4 = NewLabel(290, 162, "稼働人数")
+        OperatingHumanBox = NewNumber(390, 160, 3)
+        ValueLabel16 = NewLabel(290, 190, "稼働率 %")
+        CoefficientKBox = NewNumber(390, 188, 80)
+        SettingsGroup = New GroupBox With {.Location = New Point(8, 30), .Size = New Size(560, 220), .Text = "設定"}
+        SettingsGroup.Controls.AddRange({ValueLabel2, NormalBox, ValueLabel12, DenSelectBox, ValueLabel13, ValueLabel14, DenSelectNormalBox, ValueLabel15, ValueLabel5, SpinRateBox, ValueLabel7, ValueLabel10, AttackBox1, ValueLabel11, AttackBox2, ValueLabel9, DedamaRateBox, ValueLabel6, DenRateBox, ValueLabel17, DenKBox, ValueLabel8, ExchangeRateBox, ValueLabel18, QuantityBox, ValueLabel3, OperatingDayBox, ValueLabel4, OperatingHumanBox, ValueLabel16, CoefficientKBox})
+        StRadio = New RadioButton With {.Location = New Point(8, 18), .Text = "ST", .Checked = True}
+        JikaiRadio = New RadioButton With {.Location = New Point(8, 42), .Text = "次回"}
+        TenrakuRadio = New RadioButton With {.Location = New Point(8, 66), .Text = "転落"}
+        StockRemainBox = NewNumber(120, 18, 100, 99999)
+        GroupBox3 = New GroupBox With {.Location = New Point(580, 30), .Size = New Size(250, 96), .Text = "確変タイプ"}
+        GroupBox3.Controls.AddRange({StRadio, JikaiRadio, TenrakuRadio, StockRemainBox})
+        LimitRadio = New RadioButton With {.Location = New Point(8, 18), .Text = "持ち玉", .Checked = True}
+        LimitBox = NewNumber(120, 18, 5000, 99999)
+        DentyuRadio = New RadioButton With {.Location = New Point(8, 42), .Text = "電サポ終了"}
+        TorikiriRadio = New RadioButton With {.Location = New Point(8, 66), .Text = "取り切り"}
+        GroupBox6 = New GroupBox With {.Location = New Point(840, 30), .Size = New Size(250, 96), .Text = "ヤメ"}
+        GroupBox6.Controls.AddRange({LimitRadio, LimitBox, DentyuRadio, TorikiriRadio})
+        ValueLabel23 = NewLabel(8, 22, "開店")
+        OperatingOpenBox = NewNumber(60, 20, 10, 23)
+        ValueLabel24 = NewLabel(122, 22, ":")
+        OperatingOpenFBox = NewNumber(132, 20, 0, 59)
+        ValueLabel25 = NewLabel(200, 22, "閉店")
+        OperatingEndIBox = NewNumber(240, 20, 22, 24)
+        ValueLabel26 = NewLabel(302, 22, ":")
+        OperatingEndFBox = NewNumber(312, 20, 45, 59)
+        ValueLabel27 = NewLabel(380, 22, "(時:分)")
+        CheckBox3 = New CheckBox With {.Location = New Point(8, 46), .Text = "時間指定"}
+        ValueLabel19 = NewLabel(120, 50, "開始")
+        StartBox = NewNumber(160, 48, 10, 23)
+        ValueLabel20 = NewLabel(222, 50, ":00")
+        ValueLabel21 = NewLabel(260, 50, "終了")
+        EndBox = NewNumber(300, 48, 22, 24)
+        ValueLabel22 = NewLabel(362, 50, ":")
+        EndFunBox = NewNumber(372, 48, 0, 59)
+        ValueLabel28 = NewLabel(8, 78, "稼働時間/台・日")
+        TimeLabel = NewLabel(160, 78, "")
+        GroupBox4 = New GroupBox With {.Location = New Point(580, 132), .Size = New Size(510, 100), .Text = "営業時間"}
+        GroupBox4.Controls.AddRange({ValueLabel23, OperatingOpenBox, ValueLabel24, OperatingOpenFBox, ValueLabel25, OperatingEndIBox, ValueLabel26, OperatingEndFBox, ValueLabel27, CheckBox3, ValueLabel19, StartBox, ValueLabel20, ValueLabel21, EndBox, ValueLabel22, EndFunBox, ValueLabel28, TimeLabel})
+        ValueLabel31 = NewLabel(8, 22, "通常")
+        NormalIntervalBox = NewNumber(60, 20, 7)
+        ValueLabel32 = NewLabel(122, 22, "秒")
+        ValueLabel33 = NewLabel(150, 22, "電サポ")
+        SapoItemBox = NewNumber(210, 20, 4)
+        ValueLabel34 = NewLabel(272, 22, "秒")
+        ValueLabel35 = NewLabel(300, 22, "1R")
+        AtariItemBox = NewNumber(330, 20, 10)
+        ValueLabel36 = NewLabel(392, 22, "秒")
+        GroupBox5 = New GroupBox With {.Location = New Point(580, 238), .Size = New Size(510, 50), .Text = "所要時間"}
+        GroupBox5.Controls.AddRange({ValueLabel31, NormalIntervalBox, ValueLabel32, ValueLabel33, SapoItemBox, ValueLabel34, ValueLabel35, AtariItemBox, ValueLabel36})
+        CheckBox1 = New CheckBox With {.Location = New Point(8, 262), .Text = "乱数固定"}
+        CheckBox2 = New CheckBox With {.Location = New Point(120, 262), .Text = "結果画面", .Checked = True}
+        SpecButton = New Button With {.Location = New Point(8, 298), .Text = "スペック"}
+        SimulateButton = New Button With {.Location = New Point(104, 298), .Text = "開始"}
+        SaveButton1 = New Button With {.Location = New Point(200, 298), .Text = "条件保存"}
+        OpenButton = New Button With {.Location = New Point(296, 298), .Text = "条件読込"}
+        SaveButton2 = New Button With {.Location = New Point(392, 298), .Text = "結果保存"}
+        DatabaseButton = New Button With {.Location = New Point(488, 298), .Width = 90, .Text = "データベース"}
+        ExitButton = New Button With {.Location = New Point(584, 298), .Text = "終了"}
+        ProgressBar = New System.Windows.Forms.ProgressBar With {.Location = New Point(690, 298), .Width = 250}
+        ProgressLabel = NewLabel(950, 302, "")
+        ProgressLabel2 = NewLabel(1030, 302, "")
+        Column1 = NewColumn("項目")
+        Column2 = NewColumn("値")
+        SimResultGrid = New DataGridView With {.Location = New Point(8, 20), .Size = New Size(300, 220), .ReadOnly = True, .AllowUserToAddRows = False}
+        SimResultGrid.Columns.AddRange(Column1, Column2)
+        TouseColumn = NewColumn("当選")
+        DedamaColumn = NewColumn("出玉")
+        AttackColumn = NewColumn("回数")
+        DedamaGrid = New DataGridView With {.Location = New Point(320, 20), .Size = New Size(400, 220), .ReadOnly = True, .AllowUserToAddRows = False}
+        DedamaGrid.Columns.AddRange(TouseColumn, DedamaColumn, AttackColumn)
+        NormalLabel = NewLabel(740, 24, "")
+        NormalSenLabel = NewLabel(740, 50, "")
+        ResultNormalLabel = NewLabel(740, 76, "")
+        ResultJitanLabel = NewLabel(740, 102, "")
+        ResultSentLabel = NewLabel(740, 128, "")
+        ResultTimeLabel = NewLabel(740, 154, "")
+        ResultGroup = New GroupBox With {.Location = New Point(8, 332), .Size = New Size(1082, 250), .Text = "結果"}
+        ResultGroup.Controls.AddRange({SimResultGrid, DedamaGrid, NormalLabel, NormalSenLabel, ResultNormalLabel, ResultJitanLabel, ResultSentLabel, ResultTimeLabel})
+        Timer = New System.Windows.Forms.Timer With {.Interval = 10}
+        OpenFileDialog = New OpenFileDialog With {.Filter = "*.txt|*.txt"}
+        SaveFileDialog = New SaveFileDialog With {.Filter = "*.txt|*.txt"}
+        ClientSize = New Size(1100, 590)
+        Text = "シミュレーション"
+        Controls.AddRange({TitleLabel, SettingsGroup, GroupBox3, GroupBox6, GroupBox4, GroupBox5, CheckBox1, CheckBox2, SpecButton, SimulateButton, SaveButton1, OpenButton, SaveButton2, DatabaseButton, ExitButton, ProgressBar, ProgressLabel, ProgressLabel2, ResultGroup})
+    End Sub
+
     Friend WithEvents SettingsGroup As GroupBox
     Friend WithEvents ResultGroup As GroupBox
     Friend WithEvents TitleLabel As Label
