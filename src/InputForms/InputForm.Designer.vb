@@ -20,11 +20,11 @@ Partial Class InputForm
 
     Private Sub InitializeComponent()
         KisyuKenBox = New TextBox With {.Location = New Point(8, 8), .Width = 300}
-        GridColumn = New DataGridViewTextBoxColumn With {.HeaderText = "機種名", .AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill}
-        Grid = New DataGridView With {.Location = New Point(8, 36), .Size = New Size(300, 260), .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
+        GridColumn = NewColumn("機種名")
+        Grid = New DataGridView With {.Location = New Point(8, 36), .Size = New Size(300, 260), .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
         Grid.Columns.Add(GridColumn)
         DetailLabel = NewLabel(8, 306, "")
-        OkButton = New Button With {.Location = New Point(233, 302), .Text = "OK"}
+        OkButton = Place(New Button, 233, 302, "OK")
         ClientSize = New Size(316, 334)
         Text = "機種検索"
         Controls.AddRange({KisyuKenBox, Grid, DetailLabel, OkButton})

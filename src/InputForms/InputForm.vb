@@ -25,7 +25,6 @@ Public Class InputForm
         If Chosen() Is Nothing Then MessageBox.Show("機種を選択してください") Else DialogResult = DialogResult.OK
     End Sub
 
-    ''' <summary>The selected row that is still visible, or Nothing.</summary>
     Public Function Chosen() As DataGridViewRow
         Return Grid.SelectedRows.Cast(Of DataGridViewRow).FirstOrDefault(Function(r) r.Visible)
     End Function

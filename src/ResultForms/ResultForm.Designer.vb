@@ -22,28 +22,22 @@ Partial Class ResultForm
         FirstBindingSource = New BindingSource
         SecondBindingSource = New BindingSource
         StatisticsGrid = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
-        FirstChart = New DataVisualization.Charting.Chart With {.Dock = DockStyle.Fill}
-        FirstChart.ChartAreas.Add(New DataVisualization.Charting.ChartArea)
-        FirstChart.Series.Add(New DataVisualization.Charting.Series With {.ChartType = DataVisualization.Charting.SeriesChartType.Line})
-        SecondChart = New DataVisualization.Charting.Chart With {.Dock = DockStyle.Fill}
-        SecondChart.ChartAreas.Add(New DataVisualization.Charting.ChartArea)
-        SecondChart.Series.Add(New DataVisualization.Charting.Series With {.ChartType = DataVisualization.Charting.SeriesChartType.Column})
-        ThirdChart = New DataVisualization.Charting.Chart With {.Dock = DockStyle.Fill}
-        ThirdChart.ChartAreas.Add(New DataVisualization.Charting.ChartArea)
-        ThirdChart.Series.Add(New DataVisualization.Charting.Series With {.ChartType = DataVisualization.Charting.SeriesChartType.Column})
-        FirstTab = New TabPage With {.Text = "日別"}
+        FirstChart = NewChart(SeriesChartType.Line)
+        SecondChart = NewChart(SeriesChartType.Column)
+        ThirdChart = NewChart(SeriesChartType.Column)
+        FirstTab = New TabPage("日別")
         FirstTab.Controls.Add(StatisticsGrid)
-        SecondTab = New TabPage With {.Text = "推移"}
+        SecondTab = New TabPage("推移")
         SecondTab.Controls.Add(FirstChart)
-        ThirdTab = New TabPage With {.Text = "人別"}
+        ThirdTab = New TabPage("人別")
         ThirdTab.Controls.Add(SecondChart)
-        FourthTab = New TabPage With {.Text = "分布"}
+        FourthTab = New TabPage("分布")
         FourthTab.Controls.Add(ThirdChart)
         ResultTabs = New TabControl With {.Location = New Point(8, 8), .Size = New Size(620, 380)}
         ResultTabs.TabPages.AddRange({FirstTab, SecondTab, ThirdTab, FourthTab})
         FirstLabel = NewLabel(8, 400, "")
         SecondLabel = NewLabel(260, 400, "")
-        OkButton = New Button With {.Location = New Point(553, 396), .Text = "閉じる"}
+        OkButton = Place(New Button, 553, 396, "閉じる")
         ClientSize = New Size(636, 428)
         Text = "結果"
         Controls.AddRange({ResultTabs, FirstLabel, SecondLabel, OkButton})

@@ -16,9 +16,8 @@ Public Class ResultForm
 
     Private Sub ResultForm_Load(sender As Object, e As EventArgs)
         StatisticsGrid.DataSource = FirstBindingSource
-        Dim days As DataTable = FirstBindingSource.DataSource
-        FirstLabel.Text = "粗利 合計 " & Format(days.Compute("Sum([粗利])", ""), "#,0") & "円"
-        SecondLabel.Text = "1日平均 粗利 " & Format(days.Compute("Avg([粗利])", ""), "#,0") & "円"
+        FirstLabel.Text = "粗利 合計 " & Format(Values(FirstBindingSource, "粗利").Sum(), "#,0")
+        SecondLabel.Text = "1日平均 粗利 " & Format(Values(FirstBindingSource, "粗利").Average(), "#,0")
     End Sub
 
     Private Sub StatisticsGrid_CellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs)
@@ -26,20 +25,10 @@ Public Class ResultForm
     End Sub
 
     Private Sub ResultTabs_Selecting(sender As Object, e As TabControlCancelEventArgs)
-        Dim players = CType(SecondBindingSource.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CDbl(r("収支"))).ToList()
+        Dim players = Values(SecondBindingSource, "収支")
         If e.TabPage Is SecondTab Then FillFirstChart()
-        If e.TabPage Is ThirdTab Then
-            SecondChart.Series(0).Points.Clear()
-            For i = 0 To players.Count - 1
-                SecondChart.Series(0).Points.AddXY(i + 1, players(i))
-            Next
-        End If
-        If e.TabPage Is FourthTab Then
-            ThirdChart.Series(0).Points.Clear()
-            For Each band In players.GroupBy(Function(p) Math.Floor(p / 10000))
-                ThirdChart.Series(0).Points.AddXY(band.Key, band.Count())
-            Next
-        End If
+        If e.TabPage Is ThirdTab Then Fill(SecondChart, players.Select(Function(p, i) New PointF(i + 1, p)))
+        If e.TabPage Is FourthTab Then Fill(ThirdChart, players.GroupBy(Function(p) Math.Floor(p / 10000)).Select(Function(b) New PointF(b.Key, b.Count())))
     End Sub
 
     Private Sub FirstChart_Click(sender As Object, e As EventArgs)
@@ -51,16 +40,22 @@ Public Class ResultForm
         Close()
     End Sub
 
-    ''' <summary>粗利 per day, or its running total.</summary>
     Private Sub FillFirstChart()
-        Dim sum = 0.0
-        FirstChart.Series(0).Points.Clear()
-        For Each r As DataRow In CType(FirstBindingSource.DataSource, DataTable).Rows
-            sum = If(RunningTotal, sum, 0) + r("粗利")
-            FirstChart.Series(0).Points.AddXY(r("日"), sum)
-        Next
-        FirstChart.Invalidate()
+        Dim days = Values(FirstBindingSource, "日"), profits = Values(FirstBindingSource, "粗利")
+        Fill(FirstChart, days.Select(Function(d, i) New PointF(d, If(RunningTotal, profits.Take(i + 1).Sum(), profits(i)))))
     End Sub
+
+    Private Sub Fill(chart As Chart, points As IEnumerable(Of PointF))
+        chart.Series(0).Points.Clear()
+        For Each p In points
+            chart.Series(0).Points.AddXY(p.X, p.Y)
+        Next
+        chart.Invalidate()
+    End Sub
+
+    Private Function Values(source As BindingSource, column As String) As List(Of Double)
+        Return CType(source.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CDbl(r(column))).ToList()
+    End Function
 
 End Class
 End Namespace

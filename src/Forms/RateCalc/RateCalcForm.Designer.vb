@@ -35,7 +35,7 @@ Partial Class RateCalcForm
         KomentColumn = NewColumn("コメント")
         StateGrid = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
         StateGrid.Columns.AddRange(StateNameColumn, KakuritsuColumn, DenSapoColumn, KomentColumn)
-        StateGroup = New GroupBox With {.Location = New Point(370, 4), .Size = New Size(460, 120), .Text = "状態"}
+        StateGroup = Place(New GroupBox With {.Size = New Size(460, 120)}, 370, 4, "状態")
         StateGroup.Controls.Add(StateGrid)
         NowStateColumn = NewColumn("現状態")
         TousenColumn = NewColumn("当選")
@@ -47,9 +47,9 @@ Partial Class RateCalcForm
         FirstColumn = NewColumn("1連", True)
         SecondColumn = NewColumn("2連", True)
         ThirdColumn = NewColumn("3連", True)
-        HesoGrid = New DataGridView With {.Dock = DockStyle.Fill, .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill}
+        HesoGrid = New DataGridView With {.Dock = DockStyle.Fill}
         HesoGrid.Columns.AddRange(NowStateColumn, TousenColumn, FuriwakeColumn, RateColumn, NextStateColumn, JitanColumn, AtakaColumn, FirstColumn, SecondColumn, ThirdColumn)
-        HesoGroup = New GroupBox With {.Location = New Point(8, 130), .Size = New Size(822, 200), .Text = "ヘソ振り分け"}
+        HesoGroup = Place(New GroupBox With {.Size = New Size(1060, 200)}, 8, 130, "ヘソ振り分け")
         HesoGroup.Controls.Add(HesoGrid)
         RateDenColumn = NewColumn("振分")
         KindColumn = NewColumn("次状態")
@@ -57,10 +57,10 @@ Partial Class RateCalcForm
         Ataka2Column = NewColumn("R")
         DenGrid = New DataGridView With {.Dock = DockStyle.Fill}
         DenGrid.Columns.AddRange(RateDenColumn, KindColumn, JitanDenColumn, Ataka2Column)
-        DenGroup = New GroupBox With {.Location = New Point(8, 336), .Size = New Size(500, 160), .Text = "電チュー振り分け"}
+        DenGroup = Place(New GroupBox With {.Size = New Size(500, 160)}, 8, 336, "電チュー振り分け")
         DenGroup.Controls.Add(DenGrid)
-        OkButton = New Button With {.Location = New Point(740, 470), .Text = "OK"}
-        ClientSize = New Size(840, 504)
+        OkButton = Place(New Button, 990, 470, "OK")
+        ClientSize = New Size(1076, 504)
         Text = "スペック"
         Controls.AddRange({Label4, NameBox, Label1, KakuhenCombo, Label2, StkaisuBox, Label3, TujyouBox, KoukakuBox, StateGroup, HesoGroup, DenGroup, OkButton})
     End Sub

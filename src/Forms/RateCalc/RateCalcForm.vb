@@ -36,11 +36,9 @@ Partial Public Class RateCalcForm
         If message = "" Then DialogResult = DialogResult.OK Else MessageBox.Show(message)
     End Sub
 
-    ''' <summary>Fills the state grid and the computed columns; returns the error, or "" when all is valid.</summary>
     Public Function Calculate() As String
-        If Not IsNumeric(TujyouBox.Text) OrElse Not IsNumeric(KoukakuBox.Text) OrElse CDbl(TujyouBox.Text) <= 1 OrElse CDbl(KoukakuBox.Text) <= 1 Then Return "確率は 1 より大きい数で入力してください"
         Dim heso = Rows(HesoGrid), den = Rows(DenGrid)
-        If Not heso.All(Function(r) {r(2), r(5), r(6)}.All(AddressOf IsNumeric)) OrElse Not den.All(Function(r) {r(0), r(2), r(3)}.All(AddressOf IsNumeric)) Then Return "振分・時短・R は数値で入力してください"
+        If Not {TujyouBox.Text, KoukakuBox.Text}.All(Function(t) IsNumeric(t) AndAlso t > 1) OrElse Not heso.All(Function(r) {r(2), r(5), r(6)}.All(AddressOf IsNumeric)) OrElse Not den.All(Function(r) {r(0), r(2), r(3)}.All(AddressOf IsNumeric)) Then Return "数値が正しくありません"
         Dim n = CDbl(TujyouBox.Text), total = den.Sum(Function(r) CDbl(r(0)))
         Dim d = If(total > 0, den.Sum(Function(r) r(0) * Continuation(r(1), r(2))) / total, 0)
         StateGrid.Rows.Clear()
@@ -49,10 +47,7 @@ Partial Public Class RateCalcForm
         StateGrid.Rows.Add("時短", "1/" & n, "有")
         For i = 0 To heso.Count - 1
             Dim r = heso(i), c = Continuation(r(4), r(5))
-            HesoGrid.Rows(i).Cells(3).Value = "1/" & Format(n / (r(2) / 100), "0.0")
-            HesoGrid.Rows(i).Cells(7).Value = Format(c, "0.0%")
-            HesoGrid.Rows(i).Cells(8).Value = Format(c * d, "0.0%")
-            HesoGrid.Rows(i).Cells(9).Value = Format(c * d * d, "0.0%")
+            HesoGrid.Rows(i).SetValues(r(0), r(1), r(2), "1/" & Format(n / r(2) * 100, "0.0"), r(4), r(5), r(6), Format(c, "0.0%"), Format(c * d, "0.0%"), Format(c * d * d, "0.0%"))
         Next
         Return ""
     End Function
@@ -66,22 +61,13 @@ Partial Public Class RateCalcForm
         Return 1 - (1 - 1 / k) ^ x
     End Function
 
-    ''' <summary>The typed rows of a grid, each cell as text.</summary>
-    Public Function Rows(grid As DataGridView) As List(Of String())
-        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)).ToArray()).ToList()
-    End Function
-
-    ''' <summary>The spec text: a head line, then an H line per ヘソ row and a D line per 電チュー row.</summary>
     Public Function SpecText() As String
-        Dim lines = {String.Join(vbTab, NameBox.Text, TujyouBox.Text, KoukakuBox.Text, KakuhenCombo.SelectedIndex, StkaisuBox.Value)}.ToList()
-        lines.AddRange(Rows(HesoGrid).Select(Function(r) "H" & vbTab & String.Join(vbTab, r.Take(3).Concat(r.Skip(4).Take(3)))))
-        lines.AddRange(Rows(DenGrid).Select(Function(r) "D" & vbTab & String.Join(vbTab, r)))
-        Return String.Join(vbLf, lines)
+        Dim heso = Rows(HesoGrid).Select(Function(r) "H" & vbTab & String.Join(vbTab, r.Take(3).Concat(r.Skip(4).Take(3))))
+        Return String.Join(vbLf, {String.Join(vbTab, NameBox.Text, TujyouBox.Text, KoukakuBox.Text, KakuhenCombo.SelectedIndex, StkaisuBox.Value)}.Concat(heso).Concat(Rows(DenGrid).Select(Function(r) "D" & vbTab & String.Join(vbTab, r))))
     End Function
 
-    ''' <summary>Reads spec lines; throws before changing anything when they do not read.</summary>
-    Public Sub LoadSpec(lines As IEnumerable(Of String))
-        Dim fields = lines.Select(Function(l) l.Split(vbTab)).ToList(), head = fields(0)
+    Public Sub LoadSpec(text As String)
+        Dim fields = text.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(l) l.Split(vbTab)).ToList(), head = fields(0)
         Dim heso = fields.Where(Function(f) f(0) = "H").Select(Function(f) New Object() {f(1), f(2), CDbl(f(3)), Nothing, f(4), CDbl(f(5)), CDbl(f(6))}).ToList()
         Dim den = fields.Where(Function(f) f(0) = "D").Select(Function(f) New Object() {CDbl(f(1)), f(2), CDbl(f(3)), CDbl(f(4))}).ToList()
         If heso.Count + den.Count + 1 <> fields.Count OrElse CDbl(head(1)) <= 1 OrElse CDbl(head(2)) <= 1 OrElse CInt(head(3)) > 2 Then Throw New FormatException
@@ -92,8 +78,8 @@ Partial Public Class RateCalcForm
         KoukakuBox.Text = head(2)
         HesoGrid.Rows.Clear()
         DenGrid.Rows.Clear()
-        heso.ForEach(Sub(r) HesoGrid.Rows.Add(r))
-        den.ForEach(Sub(r) DenGrid.Rows.Add(r))
+        heso.ForEach(AddressOf HesoGrid.Rows.Add)
+        den.ForEach(AddressOf DenGrid.Rows.Add)
         Calculate()
     End Sub
 

@@ -19,7 +19,7 @@ Partial Class SimulationForm
     Private components As System.ComponentModel.IContainer
 
     Private Sub InitializeComponent()
-        TitleLabel = NewLabel(8, 8, "機種未設定")
+        TitleLabel = NewLabel(8, 8, "")
         ValueLabel2 = NewLabel(8, 22, "通常 1/")
         NormalBox = NewNumber(100, 20, 319.7D, 9999, 1)
         ValueLabel12 = NewLabel(8, 50, "確変 1/")
@@ -51,19 +51,19 @@ Partial Class SimulationForm
         OperatingHumanBox = NewNumber(390, 160, 3)
         ValueLabel16 = NewLabel(290, 190, "稼働率 %")
         CoefficientKBox = NewNumber(390, 188, 80)
-        SettingsGroup = New GroupBox With {.Location = New Point(8, 30), .Size = New Size(560, 220), .Text = "設定"}
+        SettingsGroup = Place(New GroupBox With {.Size = New Size(560, 220)}, 8, 30, "設定")
         SettingsGroup.Controls.AddRange({ValueLabel2, NormalBox, ValueLabel12, DenSelectBox, ValueLabel13, ValueLabel14, DenSelectNormalBox, ValueLabel15, ValueLabel5, SpinRateBox, ValueLabel7, ValueLabel10, AttackBox1, ValueLabel11, AttackBox2, ValueLabel9, DedamaRateBox, ValueLabel6, DenRateBox, ValueLabel17, DenKBox, ValueLabel8, ExchangeRateBox, ValueLabel18, QuantityBox, ValueLabel3, OperatingDayBox, ValueLabel4, OperatingHumanBox, ValueLabel16, CoefficientKBox})
-        StRadio = New RadioButton With {.Location = New Point(8, 18), .Text = "ST", .Checked = True}
-        JikaiRadio = New RadioButton With {.Location = New Point(8, 42), .Text = "次回"}
-        TenrakuRadio = New RadioButton With {.Location = New Point(8, 66), .Text = "転落"}
+        StRadio = Place(New RadioButton With {.Checked = True}, 8, 18, "ST")
+        JikaiRadio = Place(New RadioButton, 8, 42, "次回")
+        TenrakuRadio = Place(New RadioButton, 8, 66, "転落")
         StockRemainBox = NewNumber(120, 18, 100, 99999)
-        GroupBox3 = New GroupBox With {.Location = New Point(580, 30), .Size = New Size(250, 96), .Text = "確変タイプ"}
+        GroupBox3 = Place(New GroupBox With {.Size = New Size(250, 96)}, 580, 30, "確変タイプ")
         GroupBox3.Controls.AddRange({StRadio, JikaiRadio, TenrakuRadio, StockRemainBox})
-        LimitRadio = New RadioButton With {.Location = New Point(8, 18), .Text = "持ち玉", .Checked = True}
+        LimitRadio = Place(New RadioButton With {.Checked = True}, 8, 18, "持ち玉")
         LimitBox = NewNumber(120, 18, 5000, 99999)
-        DentyuRadio = New RadioButton With {.Location = New Point(8, 42), .Text = "電サポ終了"}
-        TorikiriRadio = New RadioButton With {.Location = New Point(8, 66), .Text = "取り切り"}
-        GroupBox6 = New GroupBox With {.Location = New Point(840, 30), .Size = New Size(250, 96), .Text = "ヤメ"}
+        DentyuRadio = Place(New RadioButton, 8, 42, "電サポ終了")
+        TorikiriRadio = Place(New RadioButton, 8, 66, "取り切り")
+        GroupBox6 = Place(New GroupBox With {.Size = New Size(250, 96)}, 840, 30, "ヤメ")
         GroupBox6.Controls.AddRange({LimitRadio, LimitBox, DentyuRadio, TorikiriRadio})
         ValueLabel23 = NewLabel(8, 22, "開店")
         OperatingOpenBox = NewNumber(60, 20, 10, 23)
@@ -74,7 +74,7 @@ Partial Class SimulationForm
         ValueLabel26 = NewLabel(302, 22, ":")
         OperatingEndFBox = NewNumber(312, 20, 45, 59)
         ValueLabel27 = NewLabel(380, 22, "(時:分)")
-        CheckBox3 = New CheckBox With {.Location = New Point(8, 46), .Text = "時間指定"}
+        CheckBox3 = Place(New CheckBox, 8, 46, "時間指定")
         ValueLabel19 = NewLabel(120, 50, "開始")
         StartBox = NewNumber(160, 48, 10, 23)
         ValueLabel20 = NewLabel(222, 50, ":00")
@@ -84,7 +84,7 @@ Partial Class SimulationForm
         EndFunBox = NewNumber(372, 48, 0, 59)
         ValueLabel28 = NewLabel(8, 78, "稼働時間/台・日")
         TimeLabel = NewLabel(160, 78, "")
-        GroupBox4 = New GroupBox With {.Location = New Point(580, 132), .Size = New Size(510, 100), .Text = "営業時間"}
+        GroupBox4 = Place(New GroupBox With {.Size = New Size(510, 100)}, 580, 132, "営業時間")
         GroupBox4.Controls.AddRange({ValueLabel23, OperatingOpenBox, ValueLabel24, OperatingOpenFBox, ValueLabel25, OperatingEndIBox, ValueLabel26, OperatingEndFBox, ValueLabel27, CheckBox3, ValueLabel19, StartBox, ValueLabel20, ValueLabel21, EndBox, ValueLabel22, EndFunBox, ValueLabel28, TimeLabel})
         ValueLabel31 = NewLabel(8, 22, "通常")
         NormalIntervalBox = NewNumber(60, 20, 7)
@@ -95,17 +95,17 @@ Partial Class SimulationForm
         ValueLabel35 = NewLabel(300, 22, "1R")
         AtariItemBox = NewNumber(330, 20, 10)
         ValueLabel36 = NewLabel(392, 22, "秒")
-        GroupBox5 = New GroupBox With {.Location = New Point(580, 238), .Size = New Size(510, 50), .Text = "所要時間"}
+        GroupBox5 = Place(New GroupBox With {.Size = New Size(510, 50)}, 580, 238, "所要時間")
         GroupBox5.Controls.AddRange({ValueLabel31, NormalIntervalBox, ValueLabel32, ValueLabel33, SapoItemBox, ValueLabel34, ValueLabel35, AtariItemBox, ValueLabel36})
-        CheckBox1 = New CheckBox With {.Location = New Point(8, 262), .Text = "乱数固定"}
-        CheckBox2 = New CheckBox With {.Location = New Point(120, 262), .Text = "結果画面", .Checked = True}
-        SpecButton = New Button With {.Location = New Point(8, 298), .Text = "スペック"}
-        SimulateButton = New Button With {.Location = New Point(104, 298), .Text = "開始"}
-        SaveButton1 = New Button With {.Location = New Point(200, 298), .Text = "条件保存"}
-        OpenButton = New Button With {.Location = New Point(296, 298), .Text = "条件読込"}
-        SaveButton2 = New Button With {.Location = New Point(392, 298), .Text = "結果保存"}
-        DatabaseButton = New Button With {.Location = New Point(488, 298), .Width = 90, .Text = "データベース"}
-        ExitButton = New Button With {.Location = New Point(584, 298), .Text = "終了"}
+        CheckBox1 = Place(New CheckBox, 8, 262, "乱数固定")
+        CheckBox2 = Place(New CheckBox With {.Checked = True}, 120, 262, "結果画面")
+        SpecButton = Place(New Button, 8, 298, "スペック")
+        SimulateButton = Place(New Button, 104, 298, "開始")
+        SaveButton1 = Place(New Button, 200, 298, "条件保存")
+        OpenButton = Place(New Button, 296, 298, "条件読込")
+        SaveButton2 = Place(New Button, 392, 298, "結果保存")
+        DatabaseButton = Place(New Button With {.Width = 90}, 488, 298, "データベース")
+        ExitButton = Place(New Button, 584, 298, "終了")
         ProgressBar = New System.Windows.Forms.ProgressBar With {.Location = New Point(690, 298), .Width = 250}
         ProgressLabel = NewLabel(950, 302, "")
         ProgressLabel2 = NewLabel(1030, 302, "")
@@ -124,7 +124,7 @@ Partial Class SimulationForm
         ResultJitanLabel = NewLabel(740, 102, "")
         ResultSentLabel = NewLabel(740, 128, "")
         ResultTimeLabel = NewLabel(740, 154, "")
-        ResultGroup = New GroupBox With {.Location = New Point(8, 332), .Size = New Size(1082, 250), .Text = "結果"}
+        ResultGroup = Place(New GroupBox With {.Size = New Size(1082, 250)}, 8, 332, "結果")
         ResultGroup.Controls.AddRange({SimResultGrid, DedamaGrid, NormalLabel, NormalSenLabel, ResultNormalLabel, ResultJitanLabel, ResultSentLabel, ResultTimeLabel})
         Timer = New System.Windows.Forms.Timer With {.Interval = 10}
         OpenFileDialog = New OpenFileDialog With {.Filter = "*.txt|*.txt"}

@@ -106,6 +106,196 @@ Partial Public Class SimulationForm
     Public ReportRatio As Double
 
 
+    Public ReadOnly SpecForm As New Forms.RateCalc.RateCalcForm
+    Private Dice As Random, Days, Players As DataTable, Heso, Den As List(Of String()), MachineState() As String, MachineSpins() As Integer
+    Private Hits As New Dictionary(Of String, Double()), FirstHits As Integer, PlaySeconds, ShareSeconds As Double
+
+    Private Sub SpecButton_Click(sender As Object, e As EventArgs) Handles SpecButton.Click
+        If SpecForm.ShowDialog() = DialogResult.OK Then ApplySpec()
+    End Sub
+
+    Public Sub ApplySpec(Optional text As String = Nothing)
+        If text IsNot Nothing Then SpecForm.LoadSpec(text)
+        NormalBox.Value = SpecForm.TujyouBox.Text
+        DenSelectNormalBox.Value = NormalBox.Value
+        DenSelectBox.Value = SpecForm.KoukakuBox.Text
+        CType(GroupBox3.Controls(SpecForm.KakuhenCombo.SelectedIndex), RadioButton).Checked = True
+        StockRemainBox.Value = SpecForm.StkaisuBox.Value
+        TitleLabel.Text = SpecForm.NameBox.Text
+    End Sub
+
+    Private Sub SimulateButton_Click(sender As Object, e As EventArgs) Handles SimulateButton.Click
+        If Not StartSimulation() Then MessageBox.Show("ヘソ振り分けがありません")
+    End Sub
+
+    Public Function StartSimulation() As Boolean
+        Heso = Rows(SpecForm.HesoGrid)
+        If Heso.Count = 0 Then Return False
+        Den = Rows(SpecForm.DenGrid).Select(Function(r) {"", "電チュー " & r(1), r(0), "", r(1), r(2), r(3)}).ToList()
+        Dice = If(CheckBox1.Checked, New Random(0), New Random())
+        Days = NewTable("日 投資 回収 粗利")
+        Players = NewTable("台 日 人 投資 回収 収支")
+        MachineState = Enumerable.Repeat("通常", QuantityBox.Value).ToArray()
+        ReDim MachineSpins(QuantityBox.Value - 1)
+        Hits.Clear()
+        DayCount = 0 : HitCount = 0 : FirstHits = 0 : SpinsDone = 0 : DenCount = 0 : PlaySeconds = 0 : LastTicks = Now.Ticks
+        Dim minutes = If(CheckBox3.Checked, (EndBox.Value - StartBox.Value) * 60 + EndFunBox.Value, (OperatingEndIBox.Value - OperatingOpenBox.Value) * 60 + OperatingEndFBox.Value - OperatingOpenFBox.Value) * CoefficientKBox.Value / 100
+        TimeLabel.Text = minutes & "分"
+        ShareSeconds = minutes * 60 / OperatingHumanBox.Value
+        ProgressBar.Maximum = OperatingDayBox.Value
+        SimulateButton.Enabled = False
+        Timer.Start()
+        Return True
+    End Function
+
+    Private Function NewTable(columns As String) As DataTable
+        Dim table As New DataTable
+        table.Columns.AddRange(columns.Split().Select(Function(c) New DataColumn(c, GetType(Double))).ToArray())
+        Return table
+    End Function
+
+    Private Sub Timer_Tick(sender As Object, e As EventArgs) Handles Timer.Tick
+        DayCount += 1
+        Dim dayIn = 0.0, dayOut = 0.0
+        For m = 0 To MachineState.Length - 1
+            For h = 1 To OperatingHumanBox.Value
+                Dim result = Play(m)
+                Players.Rows.Add(m + 1, DayCount, h, result(0), result(1), result(1) - result(0))
+                dayIn += result(0) : dayOut += result(1)
+            Next
+        Next
+        Days.Rows.Add(DayCount, dayIn, dayOut, dayIn - dayOut)
+        ProgressBar.Value = DayCount
+        ProgressLabel.Text = DayCount & "/" & OperatingDayBox.Value & "日"
+        ProgressLabel2.Text = (Now.Ticks - LastTicks) \ TimeSpan.TicksPerSecond & "秒"
+        If DayCount >= OperatingDayBox.Value Then FinishSimulation()
+    End Sub
+
+    Private Function Play(m As Integer) As Double()
+        Dim balls = 0.0, invest = 0.0, t = 0.0
+        Do
+            Dim state = MachineState(m), normal = state = "通常"
+            If t >= ShareSeconds AndAlso (normal OrElse Not TorikiriRadio.Checked) Then Exit Do
+            Dim cost = If(normal, 250 / SpinRateBox.Value, DenKBox.Value * (100 - DenRateBox.Value) / 100)
+            If balls < cost Then balls += 250 : invest += 1000
+            balls -= cost
+            If normal Then SpinsDone += 1 : t += NormalIntervalBox.Value Else DenCount += 1 : t += SapoItemBox.Value
+            If Dice.NextDouble() * If(normal, NormalBox.Value, If(state = "確変", DenSelectBox.Value, DenSelectNormalBox.Value)) < 1 Then
+                Dim rows = Heso.Where(Function(r) r(0) = state).ToList()
+                If rows.Count = 0 Then rows = If(Den.Count > 0, Den, Heso)
+                Dim pick = Dice.NextDouble() * rows.Sum(Function(r) CDbl(r(2))), hit = rows.Last()
+                For Each r In rows
+                    pick -= r(2)
+                    If pick < 0 Then hit = r : Exit For
+                Next
+                Dim pay = hit(6) * AttackBox1.Value * AttackBox2.Value * DedamaRateBox.Value / 100
+                balls += pay : t += hit(6) * AtariItemBox.Value : HitCount += 1
+                If normal Then FirstHits += 1
+                If Not Hits.ContainsKey(hit(1)) Then Hits(hit(1)) = {0, 0}
+                Hits(hit(1))(0) += pay : Hits(hit(1))(1) += 1
+                MachineState(m) = hit(4)
+                MachineSpins(m) = If(hit(4) = "時短", CInt(hit(5)), StockRemainBox.Value)
+            ElseIf Not normal Then
+                MachineSpins(m) -= 1
+                If (state = "時短" OrElse StRadio.Checked) AndAlso MachineSpins(m) <= 0 OrElse state = "確変" AndAlso TenrakuRadio.Checked AndAlso Dice.NextDouble() * StockRemainBox.Value < 1 Then MachineState(m) = "通常"
+            End If
+            If LimitRadio.Checked AndAlso balls >= LimitBox.Value OrElse DentyuRadio.Checked AndAlso Not normal AndAlso MachineState(m) = "通常" Then Exit Do
+        Loop
+        PlaySeconds += t
+        Return {invest, Math.Floor(balls) * ExchangeRateBox.Value}
+    End Function
+
+    Private Sub FinishSimulation()
+        Timer.Stop()
+        SimulateButton.Enabled = True
+        Dim invest As Double = Days.Compute("Sum([投資])", ""), back As Double = Days.Compute("Sum([回収])", "")
+        Dim items = {"大当たり", "初当たり", "投資", "回収", "粗利", "還元率"}, values = {HitCount, FirstHits, invest, back, invest - back, Math.Round(back / invest * 100, 1)}
+        SimResultGrid.Rows.Clear()
+        DedamaGrid.Rows.Clear()
+        For i = 0 To 5
+            SimResultGrid.Rows.Add(items(i), values(i))
+        Next
+        For Each h In Hits
+            DedamaGrid.Rows.Add(h.Key, Math.Round(h.Value(0)), h.Value(1))
+        Next
+        NormalLabel.Text = "初当たり 1/" & Format(SpinsDone / FirstHits, "0.0")
+        NormalSenLabel.Text = Format(SpinsDone / invest * 1000, "0.0") & "回/千円"
+        ResultNormalLabel.Text = "通常 " & SpinsDone & "回転"
+        ResultJitanLabel.Text = "電サポ " & DenCount & "回転"
+        ResultSentLabel.Text = "投資 " & invest / 1000 & "千円"
+        ResultTimeLabel.Text = Format(PlaySeconds / 3600, "0.0") & "時間"
+        Dim result As New ResultForms.ResultForm
+        result.FirstBindingSource.DataSource = Days
+        result.SecondBindingSource.DataSource = Players
+        If CheckBox2.Checked Then result.Show()
+    End Sub
+
+    Private Sub SaveButton1_Click(sender As Object, e As EventArgs) Handles SaveButton1.Click
+        If SaveFileDialog.ShowDialog() = DialogResult.OK Then SaveConditions(SaveFileDialog.FileName)
+    End Sub
+
+    Private Sub OpenButton_Click(sender As Object, e As EventArgs) Handles OpenButton.Click
+        If OpenFileDialog.ShowDialog() <> DialogResult.OK Then Return
+        Try
+            OpenConditions(OpenFileDialog.FileName)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub SaveButton2_Click(sender As Object, e As EventArgs) Handles SaveButton2.Click
+        If SaveFileDialog.ShowDialog() = DialogResult.OK Then SaveResults(SaveFileDialog.FileName)
+    End Sub
+
+    Private Sub DatabaseButton_Click(sender As Object, e As EventArgs) Handles DatabaseButton.Click
+        Try
+            Dim list = ListKisyu()
+            If list.ShowDialog() = DialogResult.OK Then ApplySpec(list.Chosen().Tag)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub ExitButton_Click(sender As Object, e As EventArgs) Handles ExitButton.Click
+        Close()
+    End Sub
+
+    Private Function Settings() As List(Of Object)
+        Dim all = Descendants(Me)
+        Return all.Where(Function(c) TypeOf c Is NumericUpDown).Concat(all.Where(Function(c) TypeOf c Is RadioButton OrElse TypeOf c Is CheckBox)).Cast(Of Object).ToList()
+    End Function
+
+    Private Function Descendants(parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(Descendants(c)))
+    End Function
+
+    Public Sub SaveConditions(path As String)
+        IO.File.WriteAllText(path, SpecForm.SpecText() & vbLf & "S" & vbTab & String.Join(vbTab, Settings().Select(Function(c) If(TypeOf c Is NumericUpDown, c.Value, c.Checked))))
+    End Sub
+
+    Public Sub OpenConditions(path As String)
+        Dim lines = IO.File.ReadAllLines(path), controls = Settings(), values = lines.Last().Split(vbTab)
+        If values(0) <> "S" OrElse values.Length <> controls.Count + 1 Then Throw New FormatException
+        Dim parsed = controls.Select(Function(c, i) If(TypeOf c Is NumericUpDown, CObj(CDec(values(i + 1))), CBool(values(i + 1)))).ToList()
+        ApplySpec(String.Join(vbLf, lines.Take(lines.Length - 1)))
+        For i = 0 To controls.Count - 1
+            If TypeOf controls(i) Is NumericUpDown Then controls(i).Value = parsed(i) Else controls(i).Checked = parsed(i)
+        Next
+    End Sub
+
+    Public Sub SaveResults(path As String)
+        IO.File.WriteAllLines(path, Rows(SimResultGrid).Concat(Rows(DedamaGrid)).Select(Function(r) String.Join(",", r)))
+    End Sub
+
+    Public Function ListKisyu() As InputForms.InputForm
+        Dim list As New InputForms.InputForm, table As New DataTable
+        Call New MySqlDataAdapter("SELECT name, spec FROM kisyu ORDER BY name", Configuration.ConfigurationManager.ConnectionStrings("kisyu").ConnectionString).Fill(table)
+        For Each row As DataRow In table.Rows
+            list.Grid.Rows(list.Grid.Rows.Add(row(0))).Tag = row(1)
+        Next
+        Return list
+    End Function
+
 #Region "条件構造体"
 
 

@@ -1,0 +1,103 @@
+Imports System.Reflection
+Imports App
+Imports App.Simulation.Ui
+Imports MySql.Data.MySqlClient
+
+Public Class FormTests
+
+    Private Shared ReadOnly Spec As String = "機種X|319.7|39.9|0|100/H|通常|確変|100|確変|0|10/D|100|時短|50|16".Replace("|", vbTab).Replace("/", vbLf)
+
+    Private Shared Sub Raise(target As Object, handler As String, Optional e As EventArgs = Nothing)
+        target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {Nothing, If(e, EventArgs.Empty)})
+    End Sub
+
+    Private Shared Function Run(Optional text As String = Nothing, Optional limit As Integer = 5000) As SimulationForm
+        Dim main As New SimulationForm
+        main.ApplySpec(If(text, Spec))
+        main.CheckBox1.Checked = True
+        main.LimitBox.Value = limit
+        Assert.True(main.StartSimulation())
+        While Not main.SimulateButton.Enabled
+            Raise(main, "Timer_Tick")
+        End While
+        Return main
+    End Function
+
+    <Fact>
+    Public Sub SpecDialogCalculatesAndRefusesBadNumbers()
+        Dim dialog = New SimulationForm().SpecForm
+        dialog.LoadSpec(Spec)
+        Raise(dialog, "RateCalcForm_Load")
+        Assert.Equal("継続 92.1%", dialog.StateGrid(3, 1).Value)
+        Raise(dialog, "HesoGrid_CellContentClick", New DataGridViewCellEventArgs(4, 0))
+        Assert.Equal("時短", dialog.HesoGrid(4, 0).Value)
+        dialog.KakuhenCombo.SelectedIndex = 1
+        Assert.False(dialog.StkaisuBox.Enabled)
+        Raise(dialog, "OkButton_Click")
+        Assert.Equal(DialogResult.OK, dialog.DialogResult)
+        dialog.TujyouBox.Text = "x"
+        Assert.NotEqual("", dialog.Calculate())
+    End Sub
+
+    <Fact>
+    Public Sub RunAgreesWithItselfAndFillsTheResultScreen()
+        Dim main = Run(), path = IO.Path.GetTempFileName(), values = Rows(main.SimResultGrid).Select(Function(r) CDbl(r(1))).ToArray()
+        Assert.Equal(values(2) - values(3), values(4))
+        Assert.Equal(2, main.DedamaGrid.Rows.Count)
+        main.SaveResults(path)
+        Assert.Equal(8, IO.File.ReadAllLines(path).Length)
+        Dim result = Application.OpenForms.OfType(Of ResultForms.ResultForm).Last()
+        Assert.Contains(values(4).ToString("#,0"), result.FirstLabel.Text)
+        Raise(result, "ResultTabs_Selecting", New TabControlCancelEventArgs(result.SecondTab, 1, False, 0))
+        Raise(result, "FirstChart_Click")
+        Assert.Equal(CSng(values(4)), result.FirstChart.Series(0).Points.Last().Y)
+        Dim style As New DataGridViewCellStyle
+        Raise(result, "StatisticsGrid_CellPainting", New DataGridViewCellPaintingEventArgs(result.StatisticsGrid, Nothing, Nothing, Nothing, 0, 3, 0, -5, "", "", style, Nothing, 0))
+        Assert.Equal(Color.Red, style.ForeColor)
+        Raise(result, "OkButton_Click")
+        Assert.True(result.IsDisposed)
+        Assert.False(New SimulationForm().StartSimulation())
+    End Sub
+
+    <Fact>
+    Public Sub StEndsAfterItsSpinsJikaiAtTheNextHitAndTheLimitStopsThePlayer()
+        For Each type In {0, 1}
+            Dim main = Run(Spec.Replace("39.9" & vbTab & "0" & vbTab & "100", "9999" & vbTab & type & vbTab & "1").Replace("時短", "確変"))
+            Assert.Equal(type = 1, main.DenCount > main.HitCount)
+        Next
+        Assert.Equal("90000", Rows(Run(limit:=1).SimResultGrid)(2)(1))
+    End Sub
+
+    <Fact>
+    Public Sub ConditionsRoundTripAndMalformedFilesChangeNothing()
+        Dim main As New SimulationForm, path = IO.Path.GetTempFileName()
+        main.ApplySpec(Spec)
+        main.DentyuRadio.Checked = True
+        main.SaveConditions(path)
+        main = New SimulationForm
+        main.OpenConditions(path)
+        Assert.Equal(Spec, main.SpecForm.SpecText())
+        Assert.True(main.DentyuRadio.Checked)
+        IO.File.WriteAllText(path, IO.File.ReadAllText(path).Replace("319.7", "x"))
+        main = New SimulationForm
+        Assert.ThrowsAny(Of Exception)(Sub() main.OpenConditions(path))
+        Assert.Equal("", main.TitleLabel.Text)
+    End Sub
+
+    <Fact>
+    Public Sub DatabaseListsSearchesAndAppliesAMachine()
+        MySqlHelper.ExecuteNonQuery(Configuration.ConfigurationManager.ConnectionStrings("kisyu").ConnectionString, "DELETE FROM kisyu; INSERT INTO kisyu VALUES ('A', @spec), ('B', @spec)", New MySqlParameter("@spec", Spec))
+        Dim main As New SimulationForm, list = main.ListKisyu()
+        list.Show()
+        Assert.Equal("2件", list.DetailLabel.Text)
+        list.KisyuKenBox.Text = "B"
+        Raise(list, "KisyuKenBox_KeyPress", New KeyPressEventArgs(vbCr))
+        Assert.Equal("1件", list.DetailLabel.Text)
+        Assert.Null(list.Chosen())
+        list.Grid.Rows(1).Selected = True
+        Raise(list, "OkButton_Click")
+        Assert.Equal(DialogResult.OK, list.DialogResult)
+        main.ApplySpec(list.Chosen().Tag)
+        Assert.Equal("機種X", main.TitleLabel.Text)
+    End Sub
+End Class
