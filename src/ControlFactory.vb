@@ -6,8 +6,12 @@ Module ControlFactory
         Return control
     End Function
 
-    Function NewLabel(x As Integer, y As Integer, text As String) As Label
+    Function NewLabel(x As Integer, y As Integer, Optional text As String = "") As Label
         Return Place(New Label With {.AutoSize = True}, x, y, text)
+    End Function
+
+    Function NewGroup(x As Integer, y As Integer, width As Integer, height As Integer, text As String) As GroupBox
+        Return Place(New GroupBox With {.Size = New Size(width, height)}, x, y, text)
     End Function
 
     Function NewNumber(x As Integer, y As Integer, value As Decimal, Optional maximum As Decimal = 100, Optional places As Integer = 0) As NumericUpDown

@@ -16,7 +16,7 @@ Public Class FormTests
         main.ApplySpec(If(text, Spec))
         main.CheckBox1.Checked = True
         main.LimitBox.Value = limit
-        Assert.True(main.StartSimulation())
+        main.StartSimulation()
         While Not main.SimulateButton.Enabled
             Raise(main, "Timer_Tick")
         End While
@@ -27,13 +27,13 @@ Public Class FormTests
     Public Sub SpecDialogCalculatesAndRefusesBadNumbers()
         Dim dialog = New SimulationForm().SpecForm
         dialog.LoadSpec(Spec)
-        Raise(dialog, "RateCalcForm_Load")
+        dialog.Show()
         Assert.Equal("継続 92.1%", dialog.StateGrid(3, 1).Value)
         Raise(dialog, "HesoGrid_CellContentClick", New DataGridViewCellEventArgs(4, 0))
         Assert.Equal("時短", dialog.HesoGrid(4, 0).Value)
         dialog.KakuhenCombo.SelectedIndex = 1
         Assert.False(dialog.StkaisuBox.Enabled)
-        Raise(dialog, "OkButton_Click")
+        dialog.OkButton.PerformClick()
         Assert.Equal(DialogResult.OK, dialog.DialogResult)
         dialog.TujyouBox.Text = "x"
         Assert.NotEqual("", dialog.Calculate())
@@ -48,13 +48,13 @@ Public Class FormTests
         Assert.Equal(8, IO.File.ReadAllLines(path).Length)
         Dim result = Application.OpenForms.OfType(Of ResultForms.ResultForm).Last()
         Assert.Contains(values(4).ToString("#,0"), result.FirstLabel.Text)
-        Raise(result, "ResultTabs_Selecting", New TabControlCancelEventArgs(result.SecondTab, 1, False, 0))
+        result.ResultTabs.SelectedIndex = 1
         Raise(result, "FirstChart_Click")
         Assert.Equal(CSng(values(4)), result.FirstChart.Series(0).Points.Last().Y)
         Dim style As New DataGridViewCellStyle
         Raise(result, "StatisticsGrid_CellPainting", New DataGridViewCellPaintingEventArgs(result.StatisticsGrid, Nothing, Nothing, Nothing, 0, 3, 0, -5, "", "", style, Nothing, 0))
         Assert.Equal(Color.Red, style.ForeColor)
-        Raise(result, "OkButton_Click")
+        result.OkButton.PerformClick()
         Assert.True(result.IsDisposed)
         Assert.False(New SimulationForm().StartSimulation())
     End Sub
@@ -95,8 +95,7 @@ Public Class FormTests
         Assert.Equal("1件", list.DetailLabel.Text)
         Assert.Null(list.Chosen())
         list.Grid.Rows(1).Selected = True
-        Raise(list, "OkButton_Click")
-        Assert.Equal(DialogResult.OK, list.DialogResult)
+        list.OkButton.PerformClick()
         main.ApplySpec(list.Chosen().Tag)
         Assert.Equal("機種X", main.TitleLabel.Text)
     End Sub

@@ -21,9 +21,9 @@ Partial Class InputForm
     Private Sub InitializeComponent()
         KisyuKenBox = New TextBox With {.Location = New Point(8, 8), .Width = 300}
         GridColumn = NewColumn("機種名")
-        Grid = New DataGridView With {.Location = New Point(8, 36), .Size = New Size(300, 260), .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
+        Grid = New DataGridView With {.Location = New Point(8, 36), .Size = New Size(300, 260), .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
         Grid.Columns.Add(GridColumn)
-        DetailLabel = NewLabel(8, 306, "")
+        DetailLabel = NewLabel(8, 306)
         OkButton = Place(New Button, 233, 302, "OK")
         ClientSize = New Size(316, 334)
         Text = "機種検索"

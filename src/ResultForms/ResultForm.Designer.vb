@@ -21,7 +21,7 @@ Partial Class ResultForm
     Private Sub InitializeComponent()
         FirstBindingSource = New BindingSource
         SecondBindingSource = New BindingSource
-        StatisticsGrid = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
+        StatisticsGrid = New DataGridView With {.Dock = DockStyle.Fill}
         FirstChart = NewChart(SeriesChartType.Line)
         SecondChart = NewChart(SeriesChartType.Column)
         ThirdChart = NewChart(SeriesChartType.Column)
@@ -35,8 +35,8 @@ Partial Class ResultForm
         FourthTab.Controls.Add(ThirdChart)
         ResultTabs = New TabControl With {.Location = New Point(8, 8), .Size = New Size(620, 380)}
         ResultTabs.TabPages.AddRange({FirstTab, SecondTab, ThirdTab, FourthTab})
-        FirstLabel = NewLabel(8, 400, "")
-        SecondLabel = NewLabel(260, 400, "")
+        FirstLabel = NewLabel(8, 400)
+        SecondLabel = NewLabel(260, 400)
         OkButton = Place(New Button, 553, 396, "閉じる")
         ClientSize = New Size(636, 428)
         Text = "結果"

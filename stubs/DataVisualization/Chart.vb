@@ -30,15 +30,14 @@ Namespace Charting
         Public ReadOnly Property Series As New List(Of Series)
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
-            Dim all = Series.SelectMany(Function(s) s.Points).ToList()
-            If all.Count = 0 Then Return
-            Dim x0 = all.Min(Function(p) p.X) - 1, xs = Width / (all.Max(Function(p) p.X) + 1 - x0)
-            Dim y1 = Math.Max(0, all.Max(Function(p) p.Y)), ys = Height / (y1 - Math.Min(0, all.Min(Function(p) p.Y)) + 1)
+            Dim ys = Series.SelectMany(Function(s) s.Points).Select(Function(p) p.Y).Concat({0, 1}).ToList()
+            Dim top = ys.Max(), scale = CSng(Height / (top - ys.Min()))
             For Each s In Series
-                Dim points = s.Points.Select(Function(p) New PointF((p.X - x0) * xs, (y1 - p.Y) * ys)).ToArray()
+                Dim gap = CSng(Width / (s.Points.Count + 1))
+                Dim points = s.Points.Select(Function(p, i) New PointF((i + 1) * gap, (top - p.Y) * scale)).ToArray()
                 If s.ChartType = SeriesChartType.Line AndAlso points.Length > 1 Then e.Graphics.DrawLines(Pens.Blue, points)
                 For Each p In points.Where(Function(q) s.ChartType = SeriesChartType.Column)
-                    e.Graphics.FillRectangle(Brushes.SteelBlue, p.X - xs / 3, Math.Min(p.Y, y1 * ys), xs * 2 / 3, Math.Abs(y1 * ys - p.Y))
+                    e.Graphics.FillRectangle(Brushes.SteelBlue, p.X - gap / 3, Math.Min(p.Y, top * scale), gap * 2 / 3, Math.Abs(top * scale - p.Y))
                 Next
             Next
         End Sub

@@ -20,22 +20,22 @@ Partial Class RateCalcForm
 
     Private Sub InitializeComponent()
         Label4 = NewLabel(8, 12, "機種名")
-        NameBox = New TextBox With {.Location = New Point(110, 8), .Width = 200}
+        NameBox = New TextBox With {.Location = New Point(110, 8)}
         Label1 = NewLabel(8, 40, "確変タイプ")
-        KakuhenCombo = New ComboBox With {.Location = New Point(110, 36), .Width = 70, .DropDownStyle = ComboBoxStyle.DropDownList}
+        KakuhenCombo = New ComboBox With {.Location = New Point(110, 36), .DropDownStyle = ComboBoxStyle.DropDownList}
         KakuhenCombo.Items.AddRange({"ST", "次回", "転落"})
-        Label2 = NewLabel(190, 40, "ST回数")
-        StkaisuBox = NewNumber(290, 36, 100, 99999)
+        Label2 = NewLabel(240, 40, "ST回数")
+        StkaisuBox = NewNumber(300, 36, 100, 99999)
         Label3 = NewLabel(8, 68, "通常・高確 1/")
-        TujyouBox = New TextBox With {.Location = New Point(110, 64), .Width = 70, .Text = "319.7"}
-        KoukakuBox = New TextBox With {.Location = New Point(190, 64), .Width = 70, .Text = "39.9"}
+        TujyouBox = New TextBox With {.Location = New Point(110, 64), .Text = "319.7"}
+        KoukakuBox = New TextBox With {.Location = New Point(215, 64), .Text = "39.9"}
         StateNameColumn = NewColumn("状態")
         KakuritsuColumn = NewColumn("確率")
         DenSapoColumn = NewColumn("電サポ")
         KomentColumn = NewColumn("コメント")
         StateGrid = New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False}
         StateGrid.Columns.AddRange(StateNameColumn, KakuritsuColumn, DenSapoColumn, KomentColumn)
-        StateGroup = Place(New GroupBox With {.Size = New Size(460, 120)}, 370, 4, "状態")
+        StateGroup = NewGroup(370, 4, 460, 120, "状態")
         StateGroup.Controls.Add(StateGrid)
         NowStateColumn = NewColumn("現状態")
         TousenColumn = NewColumn("当選")
@@ -49,7 +49,7 @@ Partial Class RateCalcForm
         ThirdColumn = NewColumn("3連", True)
         HesoGrid = New DataGridView With {.Dock = DockStyle.Fill}
         HesoGrid.Columns.AddRange(NowStateColumn, TousenColumn, FuriwakeColumn, RateColumn, NextStateColumn, JitanColumn, AtakaColumn, FirstColumn, SecondColumn, ThirdColumn)
-        HesoGroup = Place(New GroupBox With {.Size = New Size(1060, 200)}, 8, 130, "ヘソ振り分け")
+        HesoGroup = NewGroup(8, 130, 1060, 200, "ヘソ振り分け")
         HesoGroup.Controls.Add(HesoGrid)
         RateDenColumn = NewColumn("振分")
         KindColumn = NewColumn("次状態")
@@ -57,7 +57,7 @@ Partial Class RateCalcForm
         Ataka2Column = NewColumn("R")
         DenGrid = New DataGridView With {.Dock = DockStyle.Fill}
         DenGrid.Columns.AddRange(RateDenColumn, KindColumn, JitanDenColumn, Ataka2Column)
-        DenGroup = Place(New GroupBox With {.Size = New Size(500, 160)}, 8, 336, "電チュー振り分け")
+        DenGroup = NewGroup(8, 336, 500, 160, "電チュー振り分け")
         DenGroup.Controls.Add(DenGrid)
         OkButton = Place(New Button, 990, 470, "OK")
         ClientSize = New Size(1076, 504)

@@ -11,8 +11,6 @@ Partial Public Class RateCalcForm
         AddHandler HesoGrid.CellContentClick, AddressOf HesoGrid_CellContentClick
     End Sub
 
-    Private ReadOnly States As String() = {"確変", "時短", "通常"}
-
     Private Sub RateCalcForm_Load(sender As Object, e As EventArgs)
         If KakuhenCombo.SelectedIndex < 0 Then KakuhenCombo.SelectedIndex = 0
         Calculate()
@@ -25,8 +23,8 @@ Partial Public Class RateCalcForm
 
     Private Sub HesoGrid_CellContentClick(sender As Object, e As DataGridViewCellEventArgs)
         If e.RowIndex >= 0 AndAlso e.ColumnIndex = NextStateColumn.Index Then
-            Dim cell = HesoGrid(e.ColumnIndex, e.RowIndex)
-            cell.Value = States((Array.IndexOf(States, cell.Value) + 1) Mod 3)
+            Dim cell = HesoGrid(e.ColumnIndex, e.RowIndex), states = {"確変", "時短", "通常"}
+            cell.Value = states((Array.IndexOf(states, cell.Value) + 1) Mod 3)
         End If
         Calculate()
     End Sub
@@ -67,10 +65,15 @@ Partial Public Class RateCalcForm
     End Function
 
     Public Sub LoadSpec(text As String)
+        Dim check As New RateCalcForm
+        check.Fill(text)
+        If check.Calculate() <> "" Then Throw New FormatException(check.Calculate())
+        Fill(text)
+        Calculate()
+    End Sub
+
+    Private Sub Fill(text As String)
         Dim fields = text.Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(l) l.Split(vbTab)).ToList(), head = fields(0)
-        Dim heso = fields.Where(Function(f) f(0) = "H").Select(Function(f) New Object() {f(1), f(2), CDbl(f(3)), Nothing, f(4), CDbl(f(5)), CDbl(f(6))}).ToList()
-        Dim den = fields.Where(Function(f) f(0) = "D").Select(Function(f) New Object() {CDbl(f(1)), f(2), CDbl(f(3)), CDbl(f(4))}).ToList()
-        If heso.Count + den.Count + 1 <> fields.Count OrElse CDbl(head(1)) <= 1 OrElse CDbl(head(2)) <= 1 OrElse CInt(head(3)) > 2 Then Throw New FormatException
         KakuhenCombo.SelectedIndex = head(3)
         StkaisuBox.Value = head(4)
         NameBox.Text = head(0)
@@ -78,9 +81,9 @@ Partial Public Class RateCalcForm
         KoukakuBox.Text = head(2)
         HesoGrid.Rows.Clear()
         DenGrid.Rows.Clear()
-        heso.ForEach(AddressOf HesoGrid.Rows.Add)
-        den.ForEach(AddressOf DenGrid.Rows.Add)
-        Calculate()
+        For Each f In fields.Skip(1)
+            If f(0) = "H" Then HesoGrid.Rows.Add(f(1), f(2), f(3), Nothing, f(4), f(5), f(6)) Else DenGrid.Rows.Add(f(1), f(2), f(3), f(4))
+        Next
     End Sub
 
 End Class

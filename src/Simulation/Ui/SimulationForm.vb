@@ -230,8 +230,9 @@ Partial Public Class SimulationForm
         If CheckBox2.Checked Then result.Show()
     End Sub
 
-    Private Sub SaveButton1_Click(sender As Object, e As EventArgs) Handles SaveButton1.Click
-        If SaveFileDialog.ShowDialog() = DialogResult.OK Then SaveConditions(SaveFileDialog.FileName)
+    Private Sub SaveButton_Click(sender As Object, e As EventArgs) Handles SaveButton1.Click, SaveButton2.Click
+        If SaveFileDialog.ShowDialog() <> DialogResult.OK Then Return
+        If sender Is SaveButton1 Then SaveConditions(SaveFileDialog.FileName) Else SaveResults(SaveFileDialog.FileName)
     End Sub
 
     Private Sub OpenButton_Click(sender As Object, e As EventArgs) Handles OpenButton.Click
@@ -241,10 +242,6 @@ Partial Public Class SimulationForm
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
-    End Sub
-
-    Private Sub SaveButton2_Click(sender As Object, e As EventArgs) Handles SaveButton2.Click
-        If SaveFileDialog.ShowDialog() = DialogResult.OK Then SaveResults(SaveFileDialog.FileName)
     End Sub
 
     Private Sub DatabaseButton_Click(sender As Object, e As EventArgs) Handles DatabaseButton.Click
