@@ -15,7 +15,7 @@ Module ControlFactory
     End Function
 
     Function NewNumber(x As Integer, y As Integer, value As Decimal, Optional maximum As Decimal = 100, Optional places As Integer = 0) As NumericUpDown
-        Return New NumericUpDown With {.Location = New Point(x, y), .Width = 60, .Maximum = maximum, .DecimalPlaces = places, .Minimum = If(value > 0, 1, 0), .Value = value}
+        Return New NumericUpDown With {.Location = New Point(x, y), .Width = 60, .Maximum = maximum, .DecimalPlaces = places, .Value = value}
     End Function
 
     Function NewColumn(header As String, Optional isReadOnly As Boolean = False) As DataGridViewTextBoxColumn

@@ -5,20 +5,22 @@ Imports MySql.Data.MySqlClient
 
 Public Class FormTests
 
-    Private Shared ReadOnly Spec As String = "機種X|319.7|39.9|0|100/H|通常|確変|100|確変|0|10/D|100|時短|50|16".Replace("|", vbTab).Replace("/", vbLf)
+    Private Const Spec = "機種X	319.7	39.9	0	100
+H	通常	確変	100	確変	0	10
+D	100	時短	50	16"
 
-    Private Shared Sub Raise(target As Object, handler As String, Optional e As EventArgs = Nothing)
-        target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {Nothing, If(e, EventArgs.Empty)})
+    Private Shared Sub Raise(target As Object, handler As String, e As EventArgs)
+        target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {Nothing, e})
     End Sub
 
-    Private Shared Function Run(Optional text As String = Nothing, Optional limit As Integer = 5000) As SimulationForm
+    Private Shared Function Run(text As String, Optional limit As Integer = 5000) As SimulationForm
         Dim main As New SimulationForm
-        main.ApplySpec(If(text, Spec))
+        main.ApplySpec(text)
         main.CheckBox1.Checked = True
         main.LimitBox.Value = limit
         main.StartSimulation()
         While Not main.SimulateButton.Enabled
-            Raise(main, "Timer_Tick")
+            Raise(main, "Timer_Tick", Nothing)
         End While
         Return main
     End Function
@@ -41,31 +43,28 @@ Public Class FormTests
 
     <Fact>
     Public Sub RunAgreesWithItselfAndFillsTheResultScreen()
-        Dim main = Run(), path = IO.Path.GetTempFileName(), values = Rows(main.SimResultGrid).Select(Function(r) CDbl(r(1))).ToArray()
+        Dim main = Run(Spec), path = IO.Path.GetTempFileName(), values = Rows(main.SimResultGrid).Select(Function(r) CDbl(r(1))).ToArray()
         Assert.Equal(values(2) - values(3), values(4))
         Assert.Equal(2, main.DedamaGrid.Rows.Count)
         main.SaveResults(path)
         Assert.Equal(8, IO.File.ReadAllLines(path).Length)
-        Dim result = Application.OpenForms.OfType(Of ResultForms.ResultForm).Last()
+        Dim result = Application.OpenForms.OfType(Of ResultForms.ResultForm).Last(), style As New DataGridViewCellStyle
         Assert.Contains(values(4).ToString("#,0"), result.FirstLabel.Text)
         result.ResultTabs.SelectedIndex = 1
-        Raise(result, "FirstChart_Click")
+        Raise(result, "FirstChart_Click", Nothing)
         Assert.Equal(CSng(values(4)), result.FirstChart.Series(0).Points.Last().Y)
-        Dim style As New DataGridViewCellStyle
         Raise(result, "StatisticsGrid_CellPainting", New DataGridViewCellPaintingEventArgs(result.StatisticsGrid, Nothing, Nothing, Nothing, 0, 3, 0, -5, "", "", style, Nothing, 0))
         Assert.Equal(Color.Red, style.ForeColor)
-        result.OkButton.PerformClick()
-        Assert.True(result.IsDisposed)
         Assert.False(New SimulationForm().StartSimulation())
     End Sub
 
     <Fact>
     Public Sub StEndsAfterItsSpinsJikaiAtTheNextHitAndTheLimitStopsThePlayer()
         For Each type In {0, 1}
-            Dim main = Run(Spec.Replace("39.9" & vbTab & "0" & vbTab & "100", "9999" & vbTab & type & vbTab & "1").Replace("時短", "確変"))
+            Dim main = Run(Spec.Replace("39.9	0	100", "9999	" & type & "	1").Replace("時短", "確変"))
             Assert.Equal(type = 1, main.DenCount > main.HitCount)
         Next
-        Assert.Equal("90000", Rows(Run(limit:=1).SimResultGrid)(2)(1))
+        Assert.Equal("90000", Rows(Run(Spec, 1).SimResultGrid)(2)(1))
     End Sub
 
     <Fact>

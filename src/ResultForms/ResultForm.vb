@@ -15,9 +15,10 @@ Public Class ResultForm
     Private RunningTotal As Boolean
 
     Private Sub ResultForm_Load(sender As Object, e As EventArgs)
+        Dim profits = Values(FirstBindingSource, "粗利")
         StatisticsGrid.DataSource = FirstBindingSource
-        FirstLabel.Text = "粗利 合計 " & Format(Values(FirstBindingSource, "粗利").Sum(), "#,0")
-        SecondLabel.Text = "1日平均 粗利 " & Format(Values(FirstBindingSource, "粗利").Average(), "#,0")
+        FirstLabel.Text = "粗利 合計 " & Format(profits.Sum(), "#,0")
+        SecondLabel.Text = "1日平均 粗利 " & Format(profits.Average(), "#,0")
     End Sub
 
     Private Sub StatisticsGrid_CellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs)
@@ -25,24 +26,19 @@ Public Class ResultForm
     End Sub
 
     Private Sub ResultTabs_Selecting(sender As Object, e As TabControlCancelEventArgs)
-        Dim players = Values(SecondBindingSource, "収支")
-        If e.TabPage Is SecondTab Then FillFirstChart()
+        Dim profits = Values(FirstBindingSource, "粗利"), players = Values(SecondBindingSource, "収支")
+        If e.TabPage Is SecondTab Then Fill(FirstChart, profits.Select(Function(p, i) New PointF(i + 1, If(RunningTotal, profits.Take(i + 1).Sum(), p))))
         If e.TabPage Is ThirdTab Then Fill(SecondChart, players.Select(Function(p, i) New PointF(i + 1, p)))
         If e.TabPage Is FourthTab Then Fill(ThirdChart, players.GroupBy(Function(p) Math.Floor(p / 10000)).Select(Function(b) New PointF(b.Key, b.Count())))
     End Sub
 
     Private Sub FirstChart_Click(sender As Object, e As EventArgs)
         RunningTotal = Not RunningTotal
-        FillFirstChart()
+        ResultTabs_Selecting(sender, New TabControlCancelEventArgs(SecondTab, 1, False, 0))
     End Sub
 
     Private Sub OkButton_Click(sender As Object, e As EventArgs)
         Close()
-    End Sub
-
-    Private Sub FillFirstChart()
-        Dim days = Values(FirstBindingSource, "日"), profits = Values(FirstBindingSource, "粗利")
-        Fill(FirstChart, days.Select(Function(d, i) New PointF(d, If(RunningTotal, profits.Take(i + 1).Sum(), profits(i)))))
     End Sub
 
     Private Sub Fill(chart As Chart, points As IEnumerable(Of PointF))

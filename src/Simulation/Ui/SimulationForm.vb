@@ -108,7 +108,7 @@ Partial Public Class SimulationForm
 
     Public ReadOnly SpecForm As New Forms.RateCalc.RateCalcForm
     Private Dice As Random, Days, Players As DataTable, Heso, Den As List(Of String()), MachineState() As String, MachineSpins() As Integer
-    Private Hits As New Dictionary(Of String, Double()), FirstHits As Integer, PlaySeconds, ShareSeconds As Double
+    Private Hits As New List(Of (Name As String, Pay As Double, First As Boolean)), PlaySeconds, ShareSeconds As Double
 
     Private Sub SpecButton_Click(sender As Object, e As EventArgs) Handles SpecButton.Click
         If SpecForm.ShowDialog() = DialogResult.OK Then ApplySpec()
@@ -138,7 +138,7 @@ Partial Public Class SimulationForm
         MachineState = Enumerable.Repeat("通常", QuantityBox.Value).ToArray()
         ReDim MachineSpins(QuantityBox.Value - 1)
         Hits.Clear()
-        DayCount = 0 : HitCount = 0 : FirstHits = 0 : SpinsDone = 0 : DenCount = 0 : PlaySeconds = 0 : LastTicks = Now.Ticks
+        DayCount = 0 : SpinsDone = 0 : DenCount = 0 : PlaySeconds = 0 : LastTicks = Now.Ticks
         Dim minutes = If(CheckBox3.Checked, (EndBox.Value - StartBox.Value) * 60 + EndFunBox.Value, (OperatingEndIBox.Value - OperatingOpenBox.Value) * 60 + OperatingEndFBox.Value - OperatingOpenFBox.Value) * CoefficientKBox.Value / 100
         TimeLabel.Text = minutes & "分"
         ShareSeconds = minutes * 60 / OperatingHumanBox.Value
@@ -182,17 +182,15 @@ Partial Public Class SimulationForm
             If normal Then SpinsDone += 1 : t += NormalIntervalBox.Value Else DenCount += 1 : t += SapoItemBox.Value
             If Dice.NextDouble() * If(normal, NormalBox.Value, If(state = "確変", DenSelectBox.Value, DenSelectNormalBox.Value)) < 1 Then
                 Dim rows = Heso.Where(Function(r) r(0) = state).ToList()
-                If rows.Count = 0 Then rows = If(Den.Count > 0, Den, Heso)
+                If rows.Count = 0 Then rows = Den
                 Dim pick = Dice.NextDouble() * rows.Sum(Function(r) CDbl(r(2))), hit = rows.Last()
                 For Each r In rows
                     pick -= r(2)
                     If pick < 0 Then hit = r : Exit For
                 Next
                 Dim pay = hit(6) * AttackBox1.Value * AttackBox2.Value * DedamaRateBox.Value / 100
-                balls += pay : t += hit(6) * AtariItemBox.Value : HitCount += 1
-                If normal Then FirstHits += 1
-                If Not Hits.ContainsKey(hit(1)) Then Hits(hit(1)) = {0, 0}
-                Hits(hit(1))(0) += pay : Hits(hit(1))(1) += 1
+                balls += pay : t += hit(6) * AtariItemBox.Value
+                Hits.Add((hit(1), pay, normal))
                 MachineState(m) = hit(4)
                 MachineSpins(m) = If(hit(4) = "時短", CInt(hit(5)), StockRemainBox.Value)
             ElseIf Not normal Then
@@ -209,16 +207,18 @@ Partial Public Class SimulationForm
         Timer.Stop()
         SimulateButton.Enabled = True
         Dim invest As Double = Days.Compute("Sum([投資])", ""), back As Double = Days.Compute("Sum([回収])", "")
-        Dim items = {"大当たり", "初当たり", "投資", "回収", "粗利", "還元率"}, values = {HitCount, FirstHits, invest, back, invest - back, Math.Round(back / invest * 100, 1)}
+        HitCount = Hits.Count
+        Dim firstHits = Hits.Where(Function(h) h.First).Count()
+        Dim items = {"大当たり", "初当たり", "投資", "回収", "粗利", "還元率"}, values = {HitCount, firstHits, invest, back, invest - back, Math.Round(back / invest * 100, 1)}
         SimResultGrid.Rows.Clear()
         DedamaGrid.Rows.Clear()
         For i = 0 To 5
             SimResultGrid.Rows.Add(items(i), values(i))
         Next
-        For Each h In Hits
-            DedamaGrid.Rows.Add(h.Key, Math.Round(h.Value(0)), h.Value(1))
+        For Each g In Hits.GroupBy(Function(h) h.Name)
+            DedamaGrid.Rows.Add(g.Key, Math.Round(g.Sum(Function(h) h.Pay)), g.Count())
         Next
-        NormalLabel.Text = "初当たり 1/" & Format(SpinsDone / FirstHits, "0.0")
+        NormalLabel.Text = "初当たり 1/" & Format(SpinsDone / firstHits, "0.0")
         NormalSenLabel.Text = Format(SpinsDone / invest * 1000, "0.0") & "回/千円"
         ResultNormalLabel.Text = "通常 " & SpinsDone & "回転"
         ResultJitanLabel.Text = "電サポ " & DenCount & "回転"
@@ -235,19 +235,14 @@ Partial Public Class SimulationForm
         If sender Is SaveButton1 Then SaveConditions(SaveFileDialog.FileName) Else SaveResults(SaveFileDialog.FileName)
     End Sub
 
-    Private Sub OpenButton_Click(sender As Object, e As EventArgs) Handles OpenButton.Click
-        If OpenFileDialog.ShowDialog() <> DialogResult.OK Then Return
+    Private Sub OpenButton_Click(sender As Object, e As EventArgs) Handles OpenButton.Click, DatabaseButton.Click
         Try
-            OpenConditions(OpenFileDialog.FileName)
-        Catch ex As Exception
-            MessageBox.Show(ex.Message)
-        End Try
-    End Sub
-
-    Private Sub DatabaseButton_Click(sender As Object, e As EventArgs) Handles DatabaseButton.Click
-        Try
-            Dim list = ListKisyu()
-            If list.ShowDialog() = DialogResult.OK Then ApplySpec(list.Chosen().Tag)
+            If sender Is OpenButton Then
+                If OpenFileDialog.ShowDialog() = DialogResult.OK Then OpenConditions(OpenFileDialog.FileName)
+            Else
+                Dim list = ListKisyu()
+                If list.ShowDialog() = DialogResult.OK Then ApplySpec(list.Chosen().Tag)
+            End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -258,12 +253,8 @@ Partial Public Class SimulationForm
     End Sub
 
     Private Function Settings() As List(Of Object)
-        Dim all = Descendants(Me)
+        Dim all = Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(c.Controls.Cast(Of Control)))
         Return all.Where(Function(c) TypeOf c Is NumericUpDown).Concat(all.Where(Function(c) TypeOf c Is RadioButton OrElse TypeOf c Is CheckBox)).Cast(Of Object).ToList()
-    End Function
-
-    Private Function Descendants(parent As Control) As IEnumerable(Of Control)
-        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(Descendants(c)))
     End Function
 
     Public Sub SaveConditions(path As String)
@@ -272,7 +263,7 @@ Partial Public Class SimulationForm
 
     Public Sub OpenConditions(path As String)
         Dim lines = IO.File.ReadAllLines(path), controls = Settings(), values = lines.Last().Split(vbTab)
-        If values(0) <> "S" OrElse values.Length <> controls.Count + 1 Then Throw New FormatException
+        If values(0) <> "S" Then Throw New FormatException
         Dim parsed = controls.Select(Function(c, i) If(TypeOf c Is NumericUpDown, CObj(CDec(values(i + 1))), CBool(values(i + 1)))).ToList()
         ApplySpec(String.Join(vbLf, lines.Take(lines.Length - 1)))
         For i = 0 To controls.Count - 1
