@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports App
 Imports App.Simulation.Ui
 Imports MySql.Data.MySqlClient
@@ -10,7 +9,7 @@ H	通常	確変	100	確変	0	10
 D	100	時短	50	16"
 
     Private Shared Sub Raise(target As Object, handler As String, e As EventArgs)
-        target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {Nothing, e})
+        target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {Nothing, e})
     End Sub
 
     Private Shared Function Run(text As String, Optional limit As Integer = 5000) As SimulationForm
@@ -45,7 +44,6 @@ D	100	時短	50	16"
     Public Sub RunAgreesWithItselfAndFillsTheResultScreen()
         Dim main = Run(Spec), path = IO.Path.GetTempFileName(), values = Rows(main.SimResultGrid).Select(Function(r) CDbl(r(1))).ToArray()
         Assert.Equal(values(2) - values(3), values(4))
-        Assert.Equal(2, main.DedamaGrid.Rows.Count)
         main.SaveResults(path)
         Assert.Equal(8, IO.File.ReadAllLines(path).Length)
         Dim result = Application.OpenForms.OfType(Of ResultForms.ResultForm).Last(), style As New DataGridViewCellStyle

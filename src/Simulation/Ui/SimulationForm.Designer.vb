@@ -111,12 +111,12 @@ Partial Class SimulationForm
         ProgressLabel2 = NewLabel(880, 302)
         Column1 = NewColumn("項目")
         Column2 = NewColumn("値")
-        SimResultGrid = New DataGridView With {.Location = New Point(8, 20), .Size = New Size(300, 220), .AllowUserToAddRows = False}
+        SimResultGrid = New DataGridView With {.Location = New Point(8, 20), .Size = New Size(300, 220)}
         SimResultGrid.Columns.AddRange(Column1, Column2)
         TouseColumn = NewColumn("当選")
         DedamaColumn = NewColumn("出玉")
         AttackColumn = NewColumn("回数")
-        DedamaGrid = New DataGridView With {.Location = New Point(320, 20), .Size = New Size(400, 220), .AllowUserToAddRows = False}
+        DedamaGrid = New DataGridView With {.Location = New Point(320, 20), .Size = New Size(400, 220)}
         DedamaGrid.Columns.AddRange(TouseColumn, DedamaColumn, AttackColumn)
         NormalLabel = NewLabel(740, 24)
         NormalSenLabel = NewLabel(740, 50)

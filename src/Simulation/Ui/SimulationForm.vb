@@ -107,7 +107,7 @@ Partial Public Class SimulationForm
 
 
     Public ReadOnly SpecForm As New Forms.RateCalc.RateCalcForm
-    Private Dice As Random, Days, Players As DataTable, Heso, Den As List(Of String()), MachineState() As String, MachineSpins() As Integer
+    Private Dice As Random, Days, Players As DataTable, MachineState() As String, MachineSpins() As Integer
     Private Hits As New List(Of (Name As String, Pay As Double, First As Boolean)), PlaySeconds, ShareSeconds As Double
 
     Private Sub SpecButton_Click(sender As Object, e As EventArgs) Handles SpecButton.Click
@@ -129,9 +129,7 @@ Partial Public Class SimulationForm
     End Sub
 
     Public Function StartSimulation() As Boolean
-        Heso = Rows(SpecForm.HesoGrid)
-        If Heso.Count = 0 Then Return False
-        Den = Rows(SpecForm.DenGrid).Select(Function(r) {"", "電チュー " & r(1), r(0), "", r(1), r(2), r(3)}).ToList()
+        If Rows(SpecForm.HesoGrid).Count = 0 Then Return False
         Dice = If(CheckBox1.Checked, New Random(0), New Random())
         Days = NewTable("日 投資 回収 粗利")
         Players = NewTable("台 日 人 投資 回収 収支")
@@ -181,10 +179,10 @@ Partial Public Class SimulationForm
             balls -= cost
             If normal Then SpinsDone += 1 : t += NormalIntervalBox.Value Else DenCount += 1 : t += SapoItemBox.Value
             If Dice.NextDouble() * If(normal, NormalBox.Value, If(state = "確変", DenSelectBox.Value, DenSelectNormalBox.Value)) < 1 Then
-                Dim rows = Heso.Where(Function(r) r(0) = state).ToList()
-                If rows.Count = 0 Then rows = Den
-                Dim pick = Dice.NextDouble() * rows.Sum(Function(r) CDbl(r(2))), hit = rows.Last()
-                For Each r In rows
+                Dim choices = Rows(SpecForm.HesoGrid).Where(Function(r) r(0) = state).ToList()
+                If choices.Count = 0 Then choices = Rows(SpecForm.DenGrid).Select(Function(r) {"", "電チュー " & r(1), r(0), "", r(1), r(2), r(3)}).ToList()
+                Dim pick = Dice.NextDouble() * choices.Sum(Function(r) CDbl(r(2))), hit = choices.Last()
+                For Each r In choices
                     pick -= r(2)
                     If pick < 0 Then hit = r : Exit For
                 Next
@@ -276,9 +274,8 @@ Partial Public Class SimulationForm
     End Sub
 
     Public Function ListKisyu() As InputForms.InputForm
-        Dim list As New InputForms.InputForm, table As New DataTable
-        Call New MySqlDataAdapter("SELECT name, spec FROM kisyu ORDER BY name", Configuration.ConfigurationManager.ConnectionStrings("kisyu").ConnectionString).Fill(table)
-        For Each row As DataRow In table.Rows
+        Dim list As New InputForms.InputForm
+        For Each row As DataRow In MySqlHelper.ExecuteDataset(Configuration.ConfigurationManager.ConnectionStrings("kisyu").ConnectionString, "SELECT name, spec FROM kisyu ORDER BY name").Tables(0).Rows
             list.Grid.Rows(list.Grid.Rows.Add(row(0))).Tag = row(1)
         Next
         Return list
