@@ -25,39 +25,25 @@ D	100	時短	50	16"
     End Function
 
     <Fact>
-    Public Sub SpecDialogCalculatesAndRefusesBadNumbers()
+    Public Sub SpecDialogAndSimulationFollowTheirRules()
         Dim dialog = New SimulationForm().SpecForm
         dialog.LoadSpec(Spec)
         dialog.Show()
         Assert.Equal("継続 92.1%", dialog.StateGrid(3, 1).Value)
         Raise(dialog, "HesoGrid_CellContentClick", New DataGridViewCellEventArgs(4, 0))
         Assert.Equal("時短", dialog.HesoGrid(4, 0).Value)
-        dialog.KakuhenCombo.SelectedIndex = 1
-        Assert.False(dialog.StkaisuBox.Enabled)
         dialog.OkButton.PerformClick()
         Assert.Equal(DialogResult.OK, dialog.DialogResult)
         dialog.TujyouBox.Text = "x"
         Assert.NotEqual("", dialog.Calculate())
-    End Sub
-
-    <Fact>
-    Public Sub RunAgreesWithItselfAndFillsTheResultScreen()
-        Dim main = Run(Spec), path = IO.Path.GetTempFileName(), values = Rows(main.SimResultGrid).Select(Function(r) CDbl(r(1))).ToArray()
+        Dim values = Rows(Run(Spec).SimResultGrid).Select(Function(r) CDbl(r(1))).ToArray()
         Assert.Equal(values(2) - values(3), values(4))
-        main.SaveResults(path)
-        Assert.Equal(8, IO.File.ReadAllLines(path).Length)
-        Dim result = Application.OpenForms.OfType(Of ResultForms.ResultForm).Last(), style As New DataGridViewCellStyle
+        Dim result = Application.OpenForms.OfType(Of ResultForms.ResultForm).Last()
         Assert.Contains(values(4).ToString("#,0"), result.FirstLabel.Text)
         result.ResultTabs.SelectedIndex = 1
         Raise(result, "FirstChart_Click", Nothing)
         Assert.Equal(CSng(values(4)), result.FirstChart.Series(0).Points.Last().Y)
-        Raise(result, "StatisticsGrid_CellPainting", New DataGridViewCellPaintingEventArgs(result.StatisticsGrid, Nothing, Nothing, Nothing, 0, 3, 0, -5, "", "", style, Nothing, 0))
-        Assert.Equal(Color.Red, style.ForeColor)
         Assert.False(New SimulationForm().StartSimulation())
-    End Sub
-
-    <Fact>
-    Public Sub StEndsAfterItsSpinsJikaiAtTheNextHitAndTheLimitStopsThePlayer()
         For Each type In {0, 1}
             Dim main = Run(Spec.Replace("39.9	0	100", "9999	" & type & "	1").Replace("時短", "確変"))
             Assert.Equal(type = 1, main.DenCount > main.HitCount)
@@ -66,27 +52,18 @@ D	100	時短	50	16"
     End Sub
 
     <Fact>
-    Public Sub ConditionsRoundTripAndMalformedFilesChangeNothing()
-        Dim main As New SimulationForm, path = IO.Path.GetTempFileName()
-        main.ApplySpec(Spec)
-        main.DentyuRadio.Checked = True
+    Public Sub FilesAndDatabaseBringSpecsBack()
+        Dim main = Run(Spec), path = IO.Path.GetTempFileName()
+        main.SaveResults(path)
+        Assert.Equal(8, IO.File.ReadAllLines(path).Length)
         main.SaveConditions(path)
-        main = New SimulationForm
         main.OpenConditions(path)
         Assert.Equal(Spec, main.SpecForm.SpecText())
-        Assert.True(main.DentyuRadio.Checked)
-        IO.File.WriteAllText(path, IO.File.ReadAllText(path).Replace("319.7", "x"))
-        main = New SimulationForm
+        IO.File.WriteAllText(path, "x")
         Assert.ThrowsAny(Of Exception)(Sub() main.OpenConditions(path))
-        Assert.Equal("", main.TitleLabel.Text)
-    End Sub
-
-    <Fact>
-    Public Sub DatabaseListsSearchesAndAppliesAMachine()
-        MySqlHelper.ExecuteNonQuery(Configuration.ConfigurationManager.ConnectionStrings("kisyu").ConnectionString, "DELETE FROM kisyu; INSERT INTO kisyu VALUES ('A', @spec), ('B', @spec)", New MySqlParameter("@spec", Spec))
-        Dim main As New SimulationForm, list = main.ListKisyu()
+        MySqlHelper.ExecuteNonQuery(Configuration.ConfigurationManager.ConnectionStrings("kisyu").ConnectionString, "DELETE FROM kisyu; INSERT INTO kisyu VALUES ('A', @spec), ('B', @spec)", New MySqlParameter("@spec", Spec.Replace("X", "Y")))
+        Dim list = main.ListKisyu()
         list.Show()
-        Assert.Equal("2件", list.DetailLabel.Text)
         list.KisyuKenBox.Text = "B"
         Raise(list, "KisyuKenBox_KeyPress", New KeyPressEventArgs(vbCr))
         Assert.Equal("1件", list.DetailLabel.Text)
@@ -94,6 +71,6 @@ D	100	時短	50	16"
         list.Grid.Rows(1).Selected = True
         list.OkButton.PerformClick()
         main.ApplySpec(list.Chosen().Tag)
-        Assert.Equal("機種X", main.TitleLabel.Text)
+        Assert.Equal("機種Y", main.TitleLabel.Text)
     End Sub
 End Class

@@ -30,14 +30,12 @@ Namespace Charting
         Public ReadOnly Property Series As New List(Of Series)
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
-            Dim ys = Series.SelectMany(Function(s) s.Points).Select(Function(p) p.Y).Concat({0, 1}).ToList()
-            Dim top = ys.Max(), scale = CSng(Height / (top - ys.Min()))
             For Each s In Series
-                Dim gap = CSng(Width / (s.Points.Count + 1))
-                Dim points = s.Points.Select(Function(p, i) New PointF((i + 1) * gap, (top - p.Y) * scale)).ToArray()
+                Dim top = s.Points.Select(Function(p) Math.Abs(p.Y)).DefaultIfEmpty().Max() * 2 + 1, gap = Width / (s.Points.Count + 1)
+                Dim points = s.Points.Select(Function(p, i) New PointF((i + 1) * gap, Height * (0.5 - p.Y / top))).ToArray()
                 If s.ChartType = SeriesChartType.Line AndAlso points.Length > 1 Then e.Graphics.DrawLines(Pens.Blue, points)
                 For Each p In points.Where(Function(q) s.ChartType = SeriesChartType.Column)
-                    e.Graphics.FillRectangle(Brushes.SteelBlue, p.X - gap / 3, Math.Min(p.Y, top * scale), gap * 2 / 3, Math.Abs(top * scale - p.Y))
+                    e.Graphics.DrawLine(New Pen(Color.SteelBlue, 6), p.X, Height \ 2, p.X, p.Y)
                 Next
             Next
         End Sub

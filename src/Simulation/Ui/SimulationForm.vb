@@ -131,8 +131,10 @@ Partial Public Class SimulationForm
     Public Function StartSimulation() As Boolean
         If Rows(SpecForm.HesoGrid).Count = 0 Then Return False
         Dice = If(CheckBox1.Checked, New Random(0), New Random())
-        Days = NewTable("日 投資 回収 粗利")
-        Players = NewTable("台 日 人 投資 回収 収支")
+        Days = New DataTable
+        Players = New DataTable
+        Days.Columns.AddRange("日 投資 回収 粗利".Split().Select(Function(c) New DataColumn(c, GetType(Double))).ToArray())
+        Players.Columns.AddRange("台 日 人 投資 回収 収支".Split().Select(Function(c) New DataColumn(c, GetType(Double))).ToArray())
         MachineState = Enumerable.Repeat("通常", QuantityBox.Value).ToArray()
         ReDim MachineSpins(QuantityBox.Value - 1)
         Hits.Clear()
@@ -140,16 +142,9 @@ Partial Public Class SimulationForm
         Dim minutes = If(CheckBox3.Checked, (EndBox.Value - StartBox.Value) * 60 + EndFunBox.Value, (OperatingEndIBox.Value - OperatingOpenBox.Value) * 60 + OperatingEndFBox.Value - OperatingOpenFBox.Value) * CoefficientKBox.Value / 100
         TimeLabel.Text = minutes & "分"
         ShareSeconds = minutes * 60 / OperatingHumanBox.Value
-        ProgressBar.Maximum = OperatingDayBox.Value
         SimulateButton.Enabled = False
         Timer.Start()
         Return True
-    End Function
-
-    Private Function NewTable(columns As String) As DataTable
-        Dim table As New DataTable
-        table.Columns.AddRange(columns.Split().Select(Function(c) New DataColumn(c, GetType(Double))).ToArray())
-        Return table
     End Function
 
     Private Sub Timer_Tick(sender As Object, e As EventArgs) Handles Timer.Tick
@@ -163,7 +158,7 @@ Partial Public Class SimulationForm
             Next
         Next
         Days.Rows.Add(DayCount, dayIn, dayOut, dayIn - dayOut)
-        ProgressBar.Value = DayCount
+        ProgressBar.Value = DayCount * 100 \ OperatingDayBox.Value
         ProgressLabel.Text = DayCount & "/" & OperatingDayBox.Value & "日"
         ProgressLabel2.Text = (Now.Ticks - LastTicks) \ TimeSpan.TicksPerSecond & "秒"
         If DayCount >= OperatingDayBox.Value Then FinishSimulation()
@@ -198,7 +193,7 @@ Partial Public Class SimulationForm
             If LimitRadio.Checked AndAlso balls >= LimitBox.Value OrElse DentyuRadio.Checked AndAlso Not normal AndAlso MachineState(m) = "通常" Then Exit Do
         Loop
         PlaySeconds += t
-        Return {invest, Math.Floor(balls) * ExchangeRateBox.Value}
+        Return {invest, Floor(balls) * ExchangeRateBox.Value}
     End Function
 
     Private Sub FinishSimulation()
