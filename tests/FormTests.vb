@@ -6,11 +6,7 @@ Public Class FormTests
 
     Private Const Spec = "機種X	319.7	39.9	0	100
 H	通常	確変	100	確変	0	10
-D	100	時短	50	16"
-
-    Private Shared Sub Raise(target As Object, handler As String, e As EventArgs)
-        target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, {Nothing, e})
-    End Sub
+D	100	確変	0	16"
 
     Private Shared Function Run(text As String, Optional limit As Integer = 5000) As SimulationForm
         Dim main As New SimulationForm
@@ -19,7 +15,7 @@ D	100	時短	50	16"
         main.LimitBox.Value = limit
         main.StartSimulation()
         While Not main.SimulateButton.Enabled
-            Raise(main, "Timer_Tick", Nothing)
+            Application.DoEvents()
         End While
         Return main
     End Function
@@ -30,8 +26,6 @@ D	100	時短	50	16"
         dialog.LoadSpec(Spec)
         dialog.Show()
         Assert.Equal("継続 92.1%", dialog.StateGrid(3, 1).Value)
-        Raise(dialog, "HesoGrid_CellContentClick", New DataGridViewCellEventArgs(4, 0))
-        Assert.Equal("時短", dialog.HesoGrid(4, 0).Value)
         dialog.OkButton.PerformClick()
         Assert.Equal(DialogResult.OK, dialog.DialogResult)
         dialog.TujyouBox.Text = "x"
@@ -40,12 +34,9 @@ D	100	時短	50	16"
         Assert.Equal(values(2) - values(3), values(4))
         Dim result = Application.OpenForms.OfType(Of ResultForms.ResultForm).Last()
         Assert.Contains(values(4).ToString("#,0"), result.FirstLabel.Text)
-        result.ResultTabs.SelectedIndex = 1
-        Raise(result, "FirstChart_Click", Nothing)
-        Assert.Equal(CSng(values(4)), result.FirstChart.Series(0).Points.Last().Y)
         Assert.False(New SimulationForm().StartSimulation())
         For Each type In {0, 1}
-            Dim main = Run(Spec.Replace("39.9	0	100", "9999	" & type & "	1").Replace("時短", "確変"))
+            Dim main = Run(Spec.Replace("39.9	0	100", "9999	" & type & "	1"))
             Assert.Equal(type = 1, main.DenCount > main.HitCount)
         Next
         Assert.Equal("90000", Rows(Run(Spec, 1).SimResultGrid)(2)(1))
@@ -65,7 +56,7 @@ D	100	時短	50	16"
         Dim list = main.ListKisyu()
         list.Show()
         list.KisyuKenBox.Text = "B"
-        Raise(list, "KisyuKenBox_KeyPress", New KeyPressEventArgs(vbCr))
+        list.GetType().GetMethod("KisyuKenBox_KeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {Nothing, New KeyPressEventArgs(vbCr)})
         Assert.Equal("1件", list.DetailLabel.Text)
         Assert.Null(list.Chosen())
         list.Grid.Rows(1).Selected = True

@@ -22,7 +22,7 @@ Public Class InputForm
     End Sub
 
     Private Sub OkButton_Click(sender As Object, e As EventArgs)
-        If Chosen() Is Nothing Then MessageBox.Show("機種を選択してください") Else DialogResult = DialogResult.OK
+        If Chosen() Is Nothing Then MessageBox.Show("選択してください") Else DialogResult = DialogResult.OK
     End Sub
 
     Public Function Chosen() As DataGridViewRow

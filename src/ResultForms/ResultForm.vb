@@ -43,9 +43,7 @@ Public Class ResultForm
 
     Private Sub Fill(chart As Chart, points As IEnumerable(Of PointF))
         chart.Series(0).Points.Clear()
-        For Each p In points
-            chart.Series(0).Points.AddXY(p.X, p.Y)
-        Next
+        points.ToList().ForEach(Sub(p) chart.Series(0).Points.AddXY(p.X, p.Y))
         chart.Invalidate()
     End Sub
 

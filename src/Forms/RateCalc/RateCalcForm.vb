@@ -67,7 +67,7 @@ Partial Public Class RateCalcForm
     Public Sub LoadSpec(text As String)
         Dim check As New RateCalcForm
         check.Fill(text)
-        If check.Calculate() <> "" Then Throw New FormatException(check.Calculate())
+        If check.Calculate() <> "" Then Throw New FormatException
         Fill(text)
         Calculate()
     End Sub

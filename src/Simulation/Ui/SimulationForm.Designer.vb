@@ -106,7 +106,7 @@ Partial Class SimulationForm
         SaveButton2 = Place(New Button, 392, 298, "結果保存")
         DatabaseButton = Place(New Button With {.Width = 90}, 488, 298, "データベース")
         ExitButton = Place(New Button, 584, 298, "終了")
-        ProgressBar = New System.Windows.Forms.ProgressBar With {.Location = New Point(690, 298)}
+        ProgressBar = New ProgressBar With {.Location = New Point(690, 298)}
         ProgressLabel = NewLabel(800, 302)
         ProgressLabel2 = NewLabel(880, 302)
         Column1 = NewColumn("項目")
@@ -126,7 +126,7 @@ Partial Class SimulationForm
         ResultTimeLabel = NewLabel(740, 154)
         ResultGroup = NewGroup(8, 332, 1082, 250, "結果")
         ResultGroup.Controls.AddRange({SimResultGrid, DedamaGrid, NormalLabel, NormalSenLabel, ResultNormalLabel, ResultJitanLabel, ResultSentLabel, ResultTimeLabel})
-        Timer = New System.Windows.Forms.Timer
+        Timer = New Timer
         OpenFileDialog = New OpenFileDialog With {.Filter = "*.txt|*.txt"}
         SaveFileDialog = New SaveFileDialog With {.Filter = "*.txt|*.txt"}
         ClientSize = New Size(1100, 590)
