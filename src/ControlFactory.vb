@@ -28,7 +28,6 @@ Module ControlFactory
 
     Function NewChart(type As SeriesChartType) As Chart
         Dim chart As New Chart With {.Dock = DockStyle.Fill}
-        chart.ChartAreas.Add(New ChartArea)
         chart.Series.Add(New Series With {.ChartType = type})
         Return chart
     End Function

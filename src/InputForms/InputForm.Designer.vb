@@ -19,7 +19,7 @@ Partial Class InputForm
     Private components As System.ComponentModel.IContainer
 
     Private Sub InitializeComponent()
-        KisyuKenBox = New TextBox With {.Location = New Point(8, 8), .Width = 300}
+        KisyuKenBox = New TextBox With {.Location = New Point(8, 8)}
         GridColumn = NewColumn("機種名")
         Grid = New DataGridView With {.Location = New Point(8, 36), .Size = New Size(300, 260), .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
         Grid.Columns.Add(GridColumn)

@@ -7,9 +7,6 @@ Namespace Charting
         Column
     End Enum
 
-    Public Class ChartArea
-    End Class
-
     Public Class DataPointCollection
         Inherits List(Of PointF)
 
@@ -26,7 +23,6 @@ Namespace Charting
     Public Class Chart
         Inherits Control
 
-        Public ReadOnly Property ChartAreas As New List(Of ChartArea)
         Public ReadOnly Property Series As New List(Of Series)
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)

@@ -125,7 +125,7 @@ Partial Public Class SimulationForm
     End Sub
 
     Private Sub SimulateButton_Click(sender As Object, e As EventArgs) Handles SimulateButton.Click
-        If Not StartSimulation() Then MessageBox.Show("ヘソ振り分けがありません")
+        If Not StartSimulation() Then MessageBox.Show("ヘソ振り分けなし")
     End Sub
 
     Public Function StartSimulation() As Boolean
