@@ -1,6 +1,6 @@
 Module ControlFactory
 
-    Function Place(Of T As Control)(control As T, x As Integer, y As Integer, text As String) As T
+    Function Place(Of T As Control)(control As T, x As Integer, y As Integer, Optional text As String = "") As T
         control.Location = New Point(x, y)
         control.Text = text
         Return control

@@ -19,9 +19,9 @@ Partial Class InputForm
     Private components As System.ComponentModel.IContainer
 
     Private Sub InitializeComponent()
-        KisyuKenBox = New TextBox With {.Location = New Point(8, 8)}
+        KisyuKenBox = Place(New TextBox, 8, 8)
         GridColumn = NewColumn("機種名")
-        Grid = New DataGridView With {.Location = New Point(8, 36), .Size = New Size(300, 260), .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}
+        Grid = Place(New DataGridView With {.Size = New Size(300, 260), .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect}, 8, 36)
         Grid.Columns.Add(GridColumn)
         DetailLabel = NewLabel(8, 306)
         OkButton = Place(New Button, 233, 302, "OK")

@@ -33,7 +33,7 @@ Partial Class ResultForm
         ThirdTab.Controls.Add(SecondChart)
         FourthTab = New TabPage("分布")
         FourthTab.Controls.Add(ThirdChart)
-        ResultTabs = New TabControl With {.Location = New Point(8, 8), .Size = New Size(620, 380)}
+        ResultTabs = Place(New TabControl With {.Size = New Size(620, 380)}, 8, 8)
         ResultTabs.TabPages.AddRange({FirstTab, SecondTab, ThirdTab, FourthTab})
         FirstLabel = NewLabel(8, 400)
         SecondLabel = NewLabel(260, 400)

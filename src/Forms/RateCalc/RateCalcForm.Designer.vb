@@ -20,15 +20,15 @@ Partial Class RateCalcForm
 
     Private Sub InitializeComponent()
         Label4 = NewLabel(8, 12, "機種名")
-        NameBox = New TextBox With {.Location = New Point(110, 8)}
+        NameBox = Place(New TextBox, 110, 8)
         Label1 = NewLabel(8, 40, "確変タイプ")
-        KakuhenCombo = New ComboBox With {.Location = New Point(110, 36), .DropDownStyle = ComboBoxStyle.DropDownList}
+        KakuhenCombo = Place(New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}, 110, 36)
         KakuhenCombo.Items.AddRange({"ST", "次回", "転落"})
         Label2 = NewLabel(240, 40, "ST回数")
         StkaisuBox = NewNumber(300, 36, 100, 99999)
         Label3 = NewLabel(8, 68, "通常・高確 1/")
-        TujyouBox = New TextBox With {.Location = New Point(110, 64), .Text = "319.7"}
-        KoukakuBox = New TextBox With {.Location = New Point(215, 64), .Text = "39.9"}
+        TujyouBox = Place(New TextBox, 110, 64, "319.7")
+        KoukakuBox = Place(New TextBox, 215, 64, "39.9")
         StateNameColumn = NewColumn("状態")
         KakuritsuColumn = NewColumn("確率")
         DenSapoColumn = NewColumn("電サポ")

@@ -106,17 +106,17 @@ Partial Class SimulationForm
         SaveButton2 = Place(New Button, 392, 298, "結果保存")
         DatabaseButton = Place(New Button With {.Width = 90}, 488, 298, "データベース")
         ExitButton = Place(New Button, 584, 298, "終了")
-        ProgressBar = New ProgressBar With {.Location = New Point(690, 298)}
+        ProgressBar = Place(New ProgressBar, 690, 298)
         ProgressLabel = NewLabel(800, 302)
         ProgressLabel2 = NewLabel(880, 302)
         Column1 = NewColumn("項目")
         Column2 = NewColumn("値")
-        SimResultGrid = New DataGridView With {.Location = New Point(8, 20), .Size = New Size(300, 220)}
+        SimResultGrid = Place(New DataGridView With {.Size = New Size(300, 220), .AllowUserToAddRows = False}, 8, 20)
         SimResultGrid.Columns.AddRange(Column1, Column2)
         TouseColumn = NewColumn("当選")
         DedamaColumn = NewColumn("出玉")
         AttackColumn = NewColumn("回数")
-        DedamaGrid = New DataGridView With {.Location = New Point(320, 20), .Size = New Size(400, 220)}
+        DedamaGrid = Place(New DataGridView With {.Size = New Size(400, 220), .AllowUserToAddRows = False}, 320, 20)
         DedamaGrid.Columns.AddRange(TouseColumn, DedamaColumn, AttackColumn)
         NormalLabel = NewLabel(740, 24)
         NormalSenLabel = NewLabel(740, 50)

@@ -174,8 +174,9 @@ Partial Public Class SimulationForm
             balls -= cost
             If normal Then SpinsDone += 1 : t += NormalIntervalBox.Value Else DenCount += 1 : t += SapoItemBox.Value
             If Dice.NextDouble() * If(normal, NormalBox.Value, If(state = "確変", DenSelectBox.Value, DenSelectNormalBox.Value)) < 1 Then
-                Dim choices = Rows(SpecForm.HesoGrid).Where(Function(r) r(0) = state).ToList()
+                Dim choices = Rows(SpecForm.HesoGrid).Where(Function(r) If(r(0), "通常") = state).ToList()
                 If choices.Count = 0 Then choices = Rows(SpecForm.DenGrid).Select(Function(r) {"", "電チュー " & r(1), r(0), "", r(1), r(2), r(3)}).ToList()
+                If choices.Count = 0 Then choices = Rows(SpecForm.HesoGrid)
                 Dim pick = Dice.NextDouble() * choices.Sum(Function(r) CDbl(r(2))), hit = choices.Last()
                 For Each r In choices
                     pick -= r(2)
