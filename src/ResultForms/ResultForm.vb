@@ -29,7 +29,7 @@ Public Class ResultForm
         Dim profits = Values(FirstBindingSource, "粗利"), players = Values(SecondBindingSource, "収支")
         If e.TabPage Is SecondTab Then Fill(FirstChart, profits.Select(Function(p, i) New PointF(i + 1, If(RunningTotal, profits.Take(i + 1).Sum(), p))))
         If e.TabPage Is ThirdTab Then Fill(SecondChart, players.Select(Function(p, i) New PointF(i + 1, p)))
-        If e.TabPage Is FourthTab Then Fill(ThirdChart, players.GroupBy(Function(p) Math.Floor(p / 10000)).Select(Function(b) New PointF(b.Key, b.Count())))
+        If e.TabPage Is FourthTab Then Fill(ThirdChart, players.GroupBy(Function(p) Math.Floor(p / 10000)).OrderBy(Function(b) b.Key).Select(Function(b) New PointF(b.Key, b.Count())))
     End Sub
 
     Private Sub FirstChart_Click(sender As Object, e As EventArgs)
