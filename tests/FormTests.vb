@@ -55,6 +55,7 @@ D	100	確変	0	16"
         MySqlHelper.ExecuteNonQuery(Configuration.ConfigurationManager.ConnectionStrings("kisyu").ConnectionString, "DELETE FROM kisyu; INSERT INTO kisyu VALUES ('A', @spec), ('B', @spec)", New MySqlParameter("@spec", Spec.Replace("X", "Y")))
         Dim list = main.ListKisyu()
         list.Show()
+        Assert.Equal("2件", list.DetailLabel.Text)
         list.KisyuKenBox.Text = "B"
         list.GetType().GetMethod("KisyuKenBox_KeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {Nothing, New KeyPressEventArgs(vbCr)})
         Assert.Equal("1件", list.DetailLabel.Text)
