@@ -26,6 +26,8 @@ D	100	確変	0	16"
         dialog.LoadSpec(Spec)
         dialog.Show()
         Assert.Equal("継続 92.1%", dialog.StateGrid(3, 1).Value)
+        dialog.KakuhenCombo.SelectedIndex = 1
+        Assert.False(dialog.StkaisuBox.Enabled)
         dialog.OkButton.PerformClick()
         Assert.Equal(DialogResult.OK, dialog.DialogResult)
         dialog.TujyouBox.Text = "x"

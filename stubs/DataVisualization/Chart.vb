@@ -1,5 +1,4 @@
-' Stand-in for System.Windows.Forms.DataVisualization, whose Mono build throws NotImplementedException:
-' only the members the program calls. A Chart paints its series as lines or columns, scaled to its size.
+' Stand-in for Mono's unimplemented System.Windows.Forms.DataVisualization: only the members the program calls.
 Namespace Charting
 
     Public Enum SeriesChartType
