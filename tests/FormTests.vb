@@ -36,6 +36,8 @@ D	100	確変	0	16"
         Assert.Equal(values(2) - values(3), values(4))
         Dim result = Application.OpenForms.OfType(Of ResultForms.ResultForm).Last()
         Assert.Contains(values(4).ToString("#,0"), result.FirstLabel.Text)
+        result.ResultTabs.SelectedIndex = 1
+        Assert.NotEmpty(result.FirstChart.Series(0).Points)
         Assert.False(New SimulationForm().StartSimulation())
         For Each type In {0, 1}
             Dim main = Run(Spec.Replace("39.9	0	100", "9999	" & type & "	1"))

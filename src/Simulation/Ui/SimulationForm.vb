@@ -218,10 +218,11 @@ Partial Public Class SimulationForm
         ResultJitanLabel.Text = "電サポ " & DenCount & "回転"
         ResultSentLabel.Text = "投資 " & invest / 1000 & "千円"
         ResultTimeLabel.Text = Format(PlaySeconds / 3600, "0.0") & "時間"
-        Dim result As New ResultForms.ResultForm
-        result.FirstBindingSource.DataSource = Days
-        result.SecondBindingSource.DataSource = Players
-        If CheckBox2.Checked Then result.Show()
+        With New ResultForms.ResultForm
+            .FirstBindingSource.DataSource = Days
+            .SecondBindingSource.DataSource = Players
+            If CheckBox2.Checked Then .Show()
+        End With
     End Sub
 
     Private Sub SaveButton_Click(sender As Object, e As EventArgs) Handles SaveButton1.Click, SaveButton2.Click
@@ -257,7 +258,6 @@ Partial Public Class SimulationForm
 
     Public Sub OpenConditions(path As String)
         Dim lines = IO.File.ReadAllLines(path), controls = Settings(), values = lines.Last().Split(vbTab)
-        If values(0) <> "S" Then Throw New FormatException
         Dim parsed = controls.Select(Function(c, i) If(TypeOf c Is NumericUpDown, CObj(CDec(values(i + 1))), CBool(values(i + 1)))).ToList()
         ApplySpec(String.Join(vbLf, lines.Take(lines.Length - 1)))
         For i = 0 To controls.Count - 1
