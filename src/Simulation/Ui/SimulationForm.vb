@@ -7,10 +7,6 @@ Namespace Simulation.Ui
 Partial Public Class SimulationForm
 
 #Region "定数"
-    ''' <summary>
-    ''' The values run 1 to 15 with no zero, so a Short field still at its default 0 matches none of
-    ''' them.
-    ''' </summary>
     Public Const Mode1 As Integer = 1
     Public Const Mode2 As Integer = 2
     Public Const Mode3 As Integer = 3
@@ -28,10 +24,6 @@ Partial Public Class SimulationForm
     Public Const Mode15 As Integer = 15
 #End Region
 
-    ''' <summary>
-    ''' These arrays are Nothing until sized with ReDim, so check for Nothing before indexing or
-    ''' reading Length.
-    ''' </summary>
     Public SymbolInfos() As SymbolInfo
     Public TextEntries() As TextEntry
     Public RateTable() As RateEntry
@@ -78,10 +70,6 @@ Partial Public Class SimulationForm
     Public AverageGain As Double
     Public AverageLoss As Double
     Public Variance As Double
-    ''' <summary>
-    ''' Mode is Short and the constants are Integer; assigning one works because each is a constant
-    ''' within Short range.
-    ''' </summary>
     Public Mode As Short
     Public MaxTicks As Long
     Public SlotCount As Integer
@@ -93,14 +81,8 @@ Partial Public Class SimulationForm
     Public MissRatio As Double
     Public Tolerance As Single
     Public RowCount As Integer
-    ''' <summary>
-    ''' The bound is the upper index, so this holds nine counts, 0 to 8.
-    ''' </summary>
     Public ColumnCounts(8) As Integer
     Public SampleCount As Long
-    ''' <summary>
-    ''' The upper bound of 26 gives 27 slots, indices 0 to 26.
-    ''' </summary>
     Public SlotCounts(26) As Integer
     Public ReportTicks As Long
     Public ReportRatio As Double
@@ -280,11 +262,6 @@ Partial Public Class SimulationForm
 #Region "条件構造体"
 
 
-    ''' <summary>
-    ''' Members declared with Dim in a Structure are Public. A structure is a value type, so an
-    ''' array element read into a variable or a For Each variable is a copy, and changes must be
-    ''' written back through the index.
-    ''' </summary>
     Public Structure SymbolInfo
         Dim Name As String
         Dim Weight As Single
@@ -301,9 +278,6 @@ Partial Public Class SimulationForm
         Dim Text As String
     End Structure
 
-    ''' <summary>
-    ''' Kind, Group, Level, Stage and Flag are SByte, so they hold only -128 to 127.
-    ''' </summary>
     Public Structure RateEntry
         Dim Kind As SByte
         Dim Group As SByte
