@@ -32,7 +32,7 @@ Public Class ResultForm
 
     Private Sub FirstChart_Click(sender As Object, e As EventArgs)
         RunningTotal = Not RunningTotal
-        ResultTabs_Selecting(sender, New TabControlCancelEventArgs(SecondTab, 1, False, 0))
+        ResultTabs_Selecting(sender, New TabControlCancelEventArgs(SecondTab, 1, False, TabControlAction.Selecting))
     End Sub
 
     Private Sub OkButton_Click(sender As Object, e As EventArgs)
