@@ -20,6 +20,10 @@ D	100	確変	0	16"
         Return main
     End Function
 
+    Private Shared Sub Raise(form As Form, handler As String, e As EventArgs)
+        form.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {Nothing, e})
+    End Sub
+
     <Fact>
     Public Sub SpecDialogAndSimulationFollowTheirRules()
         Dim dialog = New SimulationForm().SpecForm
@@ -28,6 +32,8 @@ D	100	確変	0	16"
         Assert.Equal("継続 92.1%", dialog.StateGrid(3, 1).Value)
         dialog.KakuhenCombo.SelectedIndex = 1
         Assert.False(dialog.StkaisuBox.Enabled)
+        Raise(dialog, "HesoGrid_CellContentClick", New DataGridViewCellEventArgs(4, 0))
+        Assert.Equal("時短", dialog.HesoGrid(4, 0).Value)
         dialog.OkButton.PerformClick()
         Assert.Equal(DialogResult.OK, dialog.DialogResult)
         dialog.TujyouBox.Text = "x"
@@ -38,6 +44,8 @@ D	100	確変	0	16"
         Assert.Contains(values(4).ToString("#,0"), result.FirstLabel.Text)
         result.ResultTabs.SelectedIndex = 1
         Assert.NotEmpty(result.FirstChart.Series(0).Points)
+        Raise(result, "FirstChart_Click", Nothing)
+        Assert.Equal(CSng(values(4)), result.FirstChart.Series(0).Points.Last().Y)
         Assert.False(New SimulationForm().StartSimulation())
         For Each type In {0, 1}
             Dim main = Run(Spec.Replace("39.9	0	100", "9999	" & type & "	1"))
@@ -52,7 +60,10 @@ D	100	確変	0	16"
         main.SaveResults(path)
         Assert.Equal(8, IO.File.ReadAllLines(path).Length)
         main.SaveConditions(path)
+        main.LimitBox.Value = 1
+        main.DentyuRadio.Checked = True
         main.OpenConditions(path)
+        Assert.True(main.LimitBox.Value = 5000 AndAlso main.LimitRadio.Checked)
         Assert.Equal(Spec, main.SpecForm.SpecText())
         IO.File.WriteAllText(path, "x")
         Assert.ThrowsAny(Of Exception)(Sub() main.OpenConditions(path))
@@ -61,7 +72,7 @@ D	100	確変	0	16"
         list.Show()
         Assert.Equal("2件", list.DetailLabel.Text)
         list.KisyuKenBox.Text = "B"
-        list.GetType().GetMethod("KisyuKenBox_KeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {Nothing, New KeyPressEventArgs(vbCr)})
+        Raise(list, "KisyuKenBox_KeyPress", New KeyPressEventArgs(vbCr))
         Assert.Equal("1件", list.DetailLabel.Text)
         Assert.Null(list.Chosen())
         list.Grid.Rows(1).Selected = True
